@@ -1,0 +1,10 @@
+Namespace FGDCMetadata.SpatialReferenceClasses
+    ''' <summary>
+    ''' An unset value reads as StandardParallel (0), not Unknown (2).
+    ''' </summary>
+    Public Enum MapProjectionSystemPolarStereoType
+        StandardParallel
+        ScaleFactorAtProjectionOrigin
+        Unknown
+    End Enum
+End Namespace

@@ -1,0 +1,50 @@
+Partial Class frmEditMetadata
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents itmslctrCurrAttrDate As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents itmslctrCurrAttrDomain As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents itmslctrCurrEnumerated As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents itmslctrCurrEntityOverviewDesc As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents itmslctrCurrAttributeCitation As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents cmbxMetadataTimeConvention As System.Windows.Forms.ComboBox
+    Friend WithEvents lblMetadataTimeConvention As System.Windows.Forms.Label
+    Friend WithEvents cmbxMetadataStandardName As System.Windows.Forms.ComboBox
+    Friend WithEvents lblMetadataStandardName As System.Windows.Forms.Label
+    Friend WithEvents txtbxMetadataStandardVersion As System.Windows.Forms.TextBox
+    Friend WithEvents lblMetadataStandardVersion As System.Windows.Forms.Label
+    Friend WithEvents txtbxMetadataFutureReviewDate As System.Windows.Forms.TextBox
+    Friend WithEvents lblMetadataFutureReviewDate As System.Windows.Forms.Label
+    Friend WithEvents txtbxMetadataDate As System.Windows.Forms.TextBox
+    Friend WithEvents lblMetadataDate As System.Windows.Forms.Label
+    Friend WithEvents txtbxMetadataReviewDate As System.Windows.Forms.TextBox
+    Friend WithEvents lblMetadataReviewDate As System.Windows.Forms.Label
+    Friend WithEvents grpbxMetadataUseConstraints As System.Windows.Forms.GroupBox
+    Friend WithEvents txtbxMetadataUseConstraints As System.Windows.Forms.TextBox
+    Friend WithEvents grpbxMetadataAccessConstraints As System.Windows.Forms.GroupBox
+    Friend WithEvents txtbxMetadataAccessConstraints As System.Windows.Forms.TextBox
+    Friend WithEvents btnMetadataContact As System.Windows.Forms.Button
+    Friend WithEvents grpbxMetadataSecurity As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbxMetadataSecClassification As System.Windows.Forms.ComboBox
+    Friend WithEvents lblMetadataSecClassification As System.Windows.Forms.Label
+    Friend WithEvents txtbxMetadataSecClassificationSystem As System.Windows.Forms.TextBox
+    Friend WithEvents lblMetadataSecClassificationSystem As System.Windows.Forms.Label
+    Friend WithEvents grpbxMetadataSecurityHandlingInformation As System.Windows.Forms.GroupBox
+    Friend WithEvents txtbxMetadataSecurityHandlingInformation As System.Windows.Forms.TextBox
+    Friend WithEvents grpbxMetadataExtension As System.Windows.Forms.GroupBox
+    Friend WithEvents grpbxOnlineLinkages As System.Windows.Forms.GroupBox
+    Friend WithEvents itmslctrCurrLinkage As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents lblCurrLinkage As System.Windows.Forms.Label
+    Friend WithEvents itmslctrCurrMetadataExtension As mwOpenMetadataManagerControls.ctrlItemSelector
+    Friend WithEvents lblCurrMetadataExtension As System.Windows.Forms.Label
+    Friend WithEvents txtbxProfileName As System.Windows.Forms.TextBox
+    Friend WithEvents lblProfileName As System.Windows.Forms.Label
+    Friend WithEvents txtbxCurrLinkage As System.Windows.Forms.TextBox
+    Friend WithEvents cmbxPointVectorObjTypeVPF As System.Windows.Forms.ComboBox
+    Friend WithEvents txtbxPointOfContact As System.Windows.Forms.TextBox
+    Friend WithEvents lblPointOfContact As System.Windows.Forms.Label
+    Friend WithEvents cmbxLineageProcessTime As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbxLineageProcessDate As System.Windows.Forms.ComboBox
+    Friend WithEvents grpbxStandardOrder As System.Windows.Forms.GroupBox
+    Friend WithEvents grpbxOrderType As System.Windows.Forms.GroupBox
+    Friend WithEvents rdobtnOrderNonDigital As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,64 @@
+Partial Class frmPlanarEncoding
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtbxObMercAziMeasurePointLong As System.Windows.Forms.TextBox
+    Friend WithEvents lblObMercAziMeasurePointLong As System.Windows.Forms.Label
+    Friend WithEvents txtbxObMercAziFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxObMercAziScaleCL As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxObMercAziFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxObMercAziLatPO As System.Windows.Forms.TextBox
+    Friend WithEvents lblObMercAziScaleCL As System.Windows.Forms.Label
+    Friend WithEvents lblObMercAziFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents lblObMercAziFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents lblObMercAziLatPO As System.Windows.Forms.Label
+    Friend WithEvents txtbxMillerFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents lblMillerFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents txtbxMillerFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents lblMillerFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents txtbxMillerLongCM As System.Windows.Forms.TextBox
+    Friend WithEvents lblMillerLongCM As System.Windows.Forms.Label
+    Friend WithEvents txtbxModifiedStereoFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents lblModifiedStereoFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents txtbxModifiedStereoFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents lblModifiedStereoFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents txtbxMercFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents lblMercFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents txtbxlMercFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents lblMercFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents txtbxMercLongCM As System.Windows.Forms.TextBox
+    Friend WithEvents lblMercLongCM As System.Windows.Forms.Label
+    Friend WithEvents txtbxMercStandardParallelOrScaleAtEquator As System.Windows.Forms.TextBox
+    Friend WithEvents lblMercStandardParallelOrScaleAtEquator As System.Windows.Forms.Label
+    Friend WithEvents rdobtnMercScaleFactorAtEquator As System.Windows.Forms.RadioButton
+    Friend WithEvents rdobtnMercStandardParallel As System.Windows.Forms.RadioButton
+    Friend WithEvents txtbxLambertConStandardParallel2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblLambertConStandardParallel2 As System.Windows.Forms.Label
+    Friend WithEvents txtbxLambertConLongCM As System.Windows.Forms.TextBox
+    Friend WithEvents lblLambertConLongCM As System.Windows.Forms.Label
+    Friend WithEvents txtbxLambertConFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxLambertConStandardParallel1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxLambertConFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxLambertConLatPO As System.Windows.Forms.TextBox
+    Friend WithEvents lblLambertConStandardParallel1 As System.Windows.Forms.Label
+    Friend WithEvents lblLambertConFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents lblLambertConFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents lblLambertConLatPO As System.Windows.Forms.Label
+    Friend WithEvents txtbxLambertAziLongPC As System.Windows.Forms.TextBox
+    Friend WithEvents lblLambertAziLongPC As System.Windows.Forms.Label
+    Friend WithEvents txtbxLambertAziFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxLambertAziFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxLambertAziLatPC As System.Windows.Forms.TextBox
+    Friend WithEvents lblLambertAziFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents lblLambertAziFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents lblLambertAziLatPC As System.Windows.Forms.Label
+    Friend WithEvents txtbxGnomonicLongPC As System.Windows.Forms.TextBox
+    Friend WithEvents lblGnomonicLongPC As System.Windows.Forms.Label
+    Friend WithEvents txtbxGnomonicFalseNorthing As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxGnomonicFalseEasting As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxGnomonicLatPC As System.Windows.Forms.TextBox
+    Friend WithEvents lblGnomonicFalseNorthing As System.Windows.Forms.Label
+    Friend WithEvents lblGnomonicFalseEasting As System.Windows.Forms.Label
+    Friend WithEvents lblGnomonicLatPC As System.Windows.Forms.Label
+    Friend WithEvents txtbxVerticalNearPerspectiveHeight As System.Windows.Forms.TextBox
+
+End Class
