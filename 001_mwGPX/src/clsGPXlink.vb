@@ -2,10 +2,13 @@ Imports System.Xml.Serialization
 
 Public Class clsGPXlink
     ''' <summary>
-    ''' Child elements are matched by exact name to properties, and their inner text is copied
-    ''' as is. Attributes on the node are not read here.
+    ''' The href attribute and the child elements are matched by exact name to properties, and
+    ''' their inner text is copied as is.
     ''' </summary>
     Public Sub New(aXML As Xml.XmlNode)
+        For Each lAttribute As Xml.XmlAttribute In aXML.Attributes
+            clsGPXbase.SetSomething(Me, lAttribute.Name, lAttribute.InnerText)
+        Next
 
         For Each lChild As Xml.XmlNode In aXML.ChildNodes
             ' Errors are swallowed per child, so one bad child does not stop the rest from
