@@ -43,7 +43,7 @@ namespace GeoCoder{
 		public location[] geoCodeAddress()
 		{
 			
-				string GServiceUri = "http://maps.google.com/maps/geo?q=";
+				string GServiceUri = Properties.Settings.Default.GServiceUri;
 
 				GServiceUri +=m_address + "&output=xml&key=" + m_APIkey;
 				 XmlDocument xmlDoc = contactGoogle(GServiceUri); 

@@ -12,5 +12,14 @@ namespace GeoCoder.Properties {
                 return defaultInstance;
             }
         }
+        
+        [global::System.Configuration.ApplicationScopedSettingAttribute()]
+        [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
+        [global::System.Configuration.DefaultSettingValueAttribute("http://maps.google.com/maps/geo?q=")]
+        public string GServiceUri {
+            get {
+                return ((string)(this["GServiceUri"]));
+            }
+        }
     }
 }
