@@ -118,7 +118,7 @@ namespace MapWindow.Interfaces
         public bool Visible
         {
             get { return _visible; }
-            set { _visible = value; _host.RefreshLayers(); }
+            set { _visible = value; _host.ShowVisibility(this); }
         }
         public object GetObject() { return Data; }
 

@@ -53,7 +53,9 @@ namespace Host
             _legend.ItemCheck += (s, e) =>
             {
                 if (_fillingLegend) return;
+                _fillingLegend = true;
                 ((Layer)_legend.Items[e.Index]).Visible = e.NewValue == CheckState.Checked;
+                _fillingLegend = false;
                 SendMessage("LayerVisibleChanged");
             };
             _legend.SelectedIndexChanged += (s, e) =>
@@ -195,6 +197,13 @@ namespace Host
                 _legend.Items.Add(l, l.Visible);
             _legend.SelectedItem = Layers[Layers.CurrentLayer];
             _fillingLegend = false;
+            Map.Invalidate();
+        }
+
+        internal void ShowVisibility(Layer layer)
+        {
+            int i = _legend.Items.IndexOf(layer);
+            if (!_fillingLegend && i >= 0) { _fillingLegend = true; _legend.SetItemChecked(i, layer.Visible); _fillingLegend = false; }
             Map.Invalidate();
         }
 
