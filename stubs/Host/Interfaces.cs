@@ -185,7 +185,7 @@ namespace MapWindow.Interfaces
             set
             {
                 _currentLayer = value;
-                _host.RefreshLayers();
+                _host.ShowCurrentLayer();
                 _host.ForEachPlugin(p => p.LayerSelected(value));
             }
         }
@@ -198,6 +198,7 @@ namespace MapWindow.Interfaces
             _host.LayerList.Add(layer);
             if (NumLayers == 1) _host.View.ZoomToFullExtent();
             layer.Visible = Visible;
+            _host.RefreshLayers();
             _host.ForEachPlugin(p => p.LayersAdded(new[] { layer }));
             CurrentLayer = layer.Handle;
             return layer;

@@ -195,6 +195,13 @@ namespace Host
             _legend.Items.Clear();
             foreach (Layer l in LayerList)
                 _legend.Items.Add(l, l.Visible);
+            _fillingLegend = false;
+            ShowCurrentLayer();
+        }
+
+        internal void ShowCurrentLayer()
+        {
+            _fillingLegend = true;
             _legend.SelectedItem = Layers[Layers.CurrentLayer];
             _fillingLegend = false;
             Map.Invalidate();
