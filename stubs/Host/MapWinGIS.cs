@@ -44,6 +44,11 @@ namespace MapWinGIS
         public FieldType Type { get; set; }
     }
 
+    public class Grid
+    {
+        public string CdlgFilter { get { return "ASCII Grids (*.asc)|*.asc"; } }
+    }
+
     public class Shapefile
     {
         private Field[] _fields = new Field[0];
@@ -54,6 +59,7 @@ namespace MapWinGIS
         public ShpfileType ShapefileType { get; private set; }
         public int NumShapes { get { return Shapes.Count; } }
         public int NumFields { get { return _fields.Length; } }
+        public string CdlgFilter { get { return "ESRI Shapefiles (*.shp)|*.shp"; } }
 
         public bool Open(string ShapefileName)
         {
