@@ -682,7 +682,7 @@ Partial Public Class frmEditMetadata
     Private Sub InitializeDQAttrAccuracy()
 
         _DisableChange = True
-        txtbxAccuracyReport.Text = _Metadata.DataQuality.AttributeAccuracy.AttributeAccuracyReport
+        txtbxAccuracyReport.Text = _Metadata.DataQuality.AttributeAccuracy.AttributeAccuracy
         ' Maximum is set before LoadAttrAccuracy runs, because that method branches on it.
         itmslctrCurrAccuracyAssessment.Maximum = _Metadata.DataQuality.AttributeAccuracy.QuantAttributeAccuracyList.Count
         LoadAttrAccuracy()
@@ -708,7 +708,7 @@ Partial Public Class frmEditMetadata
 
     Private Sub txtbxAccuracyReport_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxAccuracyReport.TextChanged
 
-        _Metadata.DataQuality.AttributeAccuracy.AttributeAccuracyReport = txtbxAccuracyReport.Text
+        _Metadata.DataQuality.AttributeAccuracy.AttributeAccuracy = txtbxAccuracyReport.Text
         SetChanged(True)
 
     End Sub
@@ -801,8 +801,8 @@ Partial Public Class frmEditMetadata
     Private Sub InitializeDQPosAccuracy()
 
         _DisableChange = True
-        txtbxHorizontalAccuracyReport.Text = _Metadata.DataQuality.PositionalAccuracy.HorizontalAccuracy.HorizontalAccuracyReport
-        txtbxVerticalAccuracyReport.Text = _Metadata.DataQuality.PositionalAccuracy.VerticalAccuracy.VerticalAccuracyReport
+        txtbxHorizontalAccuracyReport.Text = _Metadata.DataQuality.PositionalAccuracy.HorizontalAccuracy.HorizontalAccuracy
+        txtbxVerticalAccuracyReport.Text = _Metadata.DataQuality.PositionalAccuracy.VerticalAccuracy.VerticalAccuracy
         ' Both maxima are set before loading, because LoadPositionalAccuracy tests each one.
         itmslctrCurrHorizAccuracyAssessment.Maximum = _Metadata.DataQuality.PositionalAccuracy.HorizontalAccuracy.QuantHorizontalAccuracyList.Count
         itmslctrCurrVertAccuracyAssessment.Maximum = _Metadata.DataQuality.PositionalAccuracy.VerticalAccuracy.QuantVerticalAccuracyList.Count
@@ -847,7 +847,7 @@ Partial Public Class frmEditMetadata
 
     Private Sub txtbxHorizontalAccuracyReport_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxHorizontalAccuracyReport.TextChanged
 
-        _Metadata.DataQuality.PositionalAccuracy.HorizontalAccuracy.HorizontalAccuracyReport = txtbxHorizontalAccuracyReport.Text
+        _Metadata.DataQuality.PositionalAccuracy.HorizontalAccuracy.HorizontalAccuracy = txtbxHorizontalAccuracyReport.Text
         SetChanged(True)
 
     End Sub
@@ -897,7 +897,7 @@ Partial Public Class frmEditMetadata
 
     Private Sub txtbxVerticalAccuracyReport_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxVerticalAccuracyReport.TextChanged
 
-        _Metadata.DataQuality.PositionalAccuracy.VerticalAccuracy.VerticalAccuracyReport = txtbxVerticalAccuracyReport.Text
+        _Metadata.DataQuality.PositionalAccuracy.VerticalAccuracy.VerticalAccuracy = txtbxVerticalAccuracyReport.Text
         SetChanged(True)
 
     End Sub

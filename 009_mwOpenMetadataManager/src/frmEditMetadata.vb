@@ -56,4 +56,14 @@ Partial Public Class frmEditMetadata
     ''' throws instead.
     ''' </summary>
     Private _CurrFilename As String
+
+    ''' <summary>
+    ''' Records an edit: sets _HasChanged and enables Apply. Does nothing while _DisableChange is
+    ''' raised, since the controls are then being filled from the model.
+    ''' </summary>
+    Private Sub SetChanged(ByVal Changed As Boolean)
+        If _DisableChange Then Exit Sub
+        _HasChanged = Changed
+        btnApply.Enabled = Changed
+    End Sub
 End Class

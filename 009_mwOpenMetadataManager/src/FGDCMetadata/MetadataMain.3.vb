@@ -625,6 +625,83 @@ Namespace FGDCMetadata
             End If
         End Sub
 
+        ''' <summary>
+        ''' Reads every stdorder of the distinfo, the elements SaveStandardOrder writes. A stdorder
+        ''' with digform children is a digital order, otherwise it stays non-digital.
+        ''' </summary>
+        Private Sub PopulateStandardOrder(ByRef node As XmlNode, ByRef currDist As Distribution)
+            For Each orderXML As XmlNode In node.SelectNodes("stdorder")
+                Dim currOrder As New DistributionClasses.StandardOrderProcess(currDist, Me)
+                currOrder.NonDigitalOrder = ReadText(orderXML, "nondig", currOrder.NonDigitalOrder)
+
+                For Each digXML As XmlNode In orderXML.SelectNodes("digform")
+                    currOrder.ProcessType = DistributionClasses.OrderProcessType.Digital
+                    Dim currDigital As New DistributionClasses.DigitalOrder(currOrder, Me)
+                    With currDigital.TransferInformation
+                        .FormatName = ReadText(digXML, "digtinfo/formname", .FormatName)
+                        If digXML.SelectSingleNode("digtinfo/formvern") IsNot Nothing Then
+                            .FormatVersionType = DistributionClasses.FormatVersionType.VersionNumber
+                            .FormatVersion = ReadText(digXML, "digtinfo/formvern", .FormatVersion)
+                        ElseIf digXML.SelectSingleNode("digtinfo/formverd") IsNot Nothing Then
+                            .FormatVersionType = DistributionClasses.FormatVersionType.VersionDate
+                            .FormatVersion = ReadText(digXML, "digtinfo/formverd", .FormatVersion)
+                        End If
+                        .FormatSpecification = ReadText(digXML, "digtinfo/formspec", .FormatSpecification)
+                        .FormatInformationContent = ReadText(digXML, "digtinfo/formcont", .FormatInformationContent)
+                        .FileDecompressionTechnique = ReadText(digXML, "digtinfo/filedec", .FileDecompressionTechnique)
+                        .FileTransferSize = ReadText(digXML, "digtinfo/transize", .FileTransferSize)
+                    End With
+
+                    For Each optXML As XmlNode In digXML.SelectNodes("digtopt")
+                        Dim currOption As New DistributionClasses.TransferOption(currDigital, Me)
+                        For Each onXML As XmlNode In optXML.SelectNodes("onlinopt")
+                            Dim currOnline As New DistributionClasses.OnlineTransfer(currOption, Me)
+                            For Each compXML As XmlNode In onXML.SelectNodes("computer")
+                                Dim currComputer As New DistributionClasses.ComputerContactInfo(currOnline, Me)
+                                If compXML.SelectSingleNode("networka") IsNot Nothing Then
+                                    currComputer.ContactType = DistributionClasses.ComputerContactType.NetworkAddress
+                                    ReadTextList(compXML, "networka/networkr", currComputer.NetworkAddresses)
+                                ElseIf compXML.SelectSingleNode("dialinst") IsNot Nothing Then
+                                    currComputer.ContactType = DistributionClasses.ComputerContactType.DialupInstructions
+                                    With currComputer.DialupInstructions
+                                        .LowestBPS = ReadText(compXML, "dialinst/lowbps", .LowestBPS)
+                                        .HighestBPS = ReadText(compXML, "dialinst/highbps", .HighestBPS)
+                                        .NumDatabits = ReadText(compXML, "dialinst/numdata", .NumDatabits)
+                                        .StopBits = ReadText(compXML, "dialinst/numstop", .StopBits)
+                                        .Parity = ReadText(compXML, "dialinst/parity", .Parity)
+                                        .CompressionSupport = ReadText(compXML, "dialinst/compress", .CompressionSupport)
+                                        ReadTextList(compXML, "dialinst/dialtel", .DialupTelephoneNumbers)
+                                        ReadTextList(compXML, "dialinst/dialfile", .DialupFilenames)
+                                    End With
+                                End If
+                                currOnline.ComputerContacts.Add(currComputer)
+                            Next
+                            currOnline.AccessInstructions = ReadText(onXML, "accinstr", currOnline.AccessInstructions)
+                            currOnline.OnlineComputerAndOperatingSystem = ReadText(onXML, "oncomp", currOnline.OnlineComputerAndOperatingSystem)
+                            currOption.OnlineTransfer.Add(currOnline)
+                        Next
+
+                        For Each offXML As XmlNode In optXML.SelectNodes("offoptn")
+                            Dim currOffline As New DistributionClasses.OfflineTransfer(currOption, Me)
+                            currOffline.OfflineMedia = ReadText(offXML, "offmedia", currOffline.OfflineMedia)
+                            ReadTextList(offXML, "reccap/recden", currOffline.RecordingCapacity.RecordingDensities)
+                            currOffline.RecordingCapacity.RecordingDensityUnits = ReadText(offXML, "reccap/recdenu", currOffline.RecordingCapacity.RecordingDensityUnits)
+                            ReadTextList(offXML, "recfmt", currOffline.RecordingFormats)
+                            currOffline.CompatibilityInfo = ReadText(offXML, "compat", currOffline.CompatibilityInfo)
+                            currOption.OfflineTransfer.Add(currOffline)
+                        Next
+                        currDigital.TransferOptions.Add(currOption)
+                    Next
+                    currOrder.DigitalOrders.Add(currDigital)
+                Next
+
+                currOrder.Fees = ReadText(orderXML, "fees", currOrder.Fees)
+                currOrder.OrderingInstructions = ReadText(orderXML, "ordering", currOrder.OrderingInstructions)
+                currOrder.Turnaround = ReadText(orderXML, "turnarnd", currOrder.Turnaround)
+                currDist.StandardOrderProcess.Add(currOrder)
+            Next
+        End Sub
+
 #End Region 'Distributions
 
     End Class 'MetadataMain

@@ -7,6 +7,139 @@ Partial Public Class MetadataMain
 #Region "Spatial Reference Info Sections"
 
     ''' <summary>
+    ''' Writes the grid system name and the element for its type. Each type reads
+    ''' SystemDefinitionValues by position, in the order the Populate routines fill it, and writes
+    ''' nothing for a list of the wrong length.
+    ''' </summary>
+    Private Sub SaveGridCoordSystem(ByRef gridXML As XmlNode, ByRef gridCoord As SpatialReferenceClasses.GridCoordinateSystem)
+
+        If gridCoord.SystemName <> "" Then
+            GetOrCreateNode(gridXML, "gridsysn").InnerText = gridCoord.SystemName
+        End If
+
+        Select Case gridCoord.GridSystemType
+            Case SpatialReferenceClasses.GridCoordSystemType.UniversalTransverseMercator
+                SaveGridUTM(gridXML, gridCoord)
+            Case SpatialReferenceClasses.GridCoordSystemType.UniversalPolarStereographic
+                SaveGridUPS(gridXML, gridCoord)
+            Case SpatialReferenceClasses.GridCoordSystemType.StatePlaneCoordinateSystem
+                SaveGridStatePlane(gridXML, gridCoord)
+            Case SpatialReferenceClasses.GridCoordSystemType.ARCCoordinateSystem
+                SaveGridARC(gridXML, gridCoord)
+            Case SpatialReferenceClasses.GridCoordSystemType.OtherGridSystem
+                If gridCoord.SystemDefinitionValues.Count = 1 Then
+                    GetOrCreateNode(gridXML, "othergrd").InnerText = gridCoord.SystemDefinitionValues.Item(0)
+                End If
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' Six values: zone, then scale factor, central meridian, latitude of origin, false easting and
+    ''' false northing of the transverse mercator.
+    ''' </summary>
+    Private Sub SaveGridUTM(ByRef gridXML As XmlNode, ByRef gridCoord As SpatialReferenceClasses.GridCoordinateSystem)
+
+        If gridCoord.SystemDefinitionValues.Count = 6 Then
+            Dim utmXML As XmlNode = GetOrCreateNode(gridXML, "utm")
+            GetOrCreateNode(utmXML, "utmzone").InnerText = gridCoord.SystemDefinitionValues.Item(0)
+            SaveGridValues(GetOrCreateNode(utmXML, "transmer"), New String() {"sfctrmer", "longcm", "latprjo", "feast", "fnorth"}, gridCoord, 1)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Five values: zone, straight vertical longitude, standard parallel or scale factor (as
+    ''' GridCoordUPSType says), false easting and false northing.
+    ''' </summary>
+    Private Sub SaveGridUPS(ByRef gridXML As XmlNode, ByRef gridCoord As SpatialReferenceClasses.GridCoordinateSystem)
+
+        If gridCoord.SystemDefinitionValues.Count = 5 Then
+            Dim upsXML As XmlNode = GetOrCreateNode(gridXML, "ups")
+            GetOrCreateNode(upsXML, "upszone").InnerText = gridCoord.SystemDefinitionValues.Item(0)
+            Dim parllName As String = "stdparll"
+            If gridCoord.GridCoordUPSType = SpatialReferenceClasses.GridCoordSystemUPSType.ScaleFactorAtProjectionOrigin Then parllName = "sfprjorg"
+            SaveGridValues(GetOrCreateNode(upsXML, "polarst"), New String() {"svlong", parllName, "feast", "fnorth"}, gridCoord, 1)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Zone at index 0, then the projection of GridSystemStatePlaneType in the layout
+    ''' PopulateGridStatePlane fills: Lambert with one or two parallels (6 or 7 values), transverse
+    ''' mercator (6), oblique mercator by azimuth (7) or by two points (9, latitudes before
+    ''' longitudes), polyconic (5, latitude of origin before central meridian).
+    ''' </summary>
+    Private Sub SaveGridStatePlane(ByRef gridXML As XmlNode, ByRef gridCoord As SpatialReferenceClasses.GridCoordinateSystem)
+
+        Dim values As List(Of String) = gridCoord.SystemDefinitionValues
+        Dim spcsXML As XmlNode
+        Dim projXML As XmlNode
+
+        Select Case gridCoord.GridSystemStatePlaneType
+            Case SpatialReferenceClasses.GridCoordSystemStatePlaneType.LambertConformalConic
+                If values.Count = 6 Or values.Count = 7 Then
+                    spcsXML = GetOrCreateNode(gridXML, "spcs")
+                    GetOrCreateNode(spcsXML, "spcszone").InnerText = values.Item(0)
+                    projXML = GetOrCreateNode(spcsXML, "lambertc")
+                    GetOrCreateNodes(projXML, "stdparll", -1, values.Count - 5)
+                    For i As Integer = 0 To values.Count - 6
+                        GetOrCreateNodes(projXML, "stdparll", i, values.Count - 5).InnerText = values.Item(1 + i)
+                    Next
+                    SaveGridValues(projXML, New String() {"longcm", "latprjo", "feast", "fnorth"}, gridCoord, values.Count - 4)
+                End If
+            Case SpatialReferenceClasses.GridCoordSystemStatePlaneType.TransverseMercator
+                If values.Count = 6 Then
+                    spcsXML = GetOrCreateNode(gridXML, "spcs")
+                    GetOrCreateNode(spcsXML, "spcszone").InnerText = values.Item(0)
+                    SaveGridValues(GetOrCreateNode(spcsXML, "transmer"), New String() {"sfctrmer", "longcm", "latprjo", "feast", "fnorth"}, gridCoord, 1)
+                End If
+            Case SpatialReferenceClasses.GridCoordSystemStatePlaneType.ObliqueMercator
+                If gridCoord.GridSystemObliqueMercatorLineType = SpatialReferenceClasses.GridCoordSystemObliqueMercatorLineType.Azimuth And values.Count = 7 Then
+                    spcsXML = GetOrCreateNode(gridXML, "spcs")
+                    GetOrCreateNode(spcsXML, "spcszone").InnerText = values.Item(0)
+                    projXML = GetOrCreateNode(spcsXML, "obqmerc")
+                    GetOrCreateNode(projXML, "sfctrlin").InnerText = values.Item(1)
+                    SaveGridValues(GetOrCreateNode(projXML, "obqlazim"), New String() {"azimangl", "azimptl"}, gridCoord, 2)
+                    SaveGridValues(projXML, New String() {"latprjo", "feast", "fnorth"}, gridCoord, 4)
+                ElseIf gridCoord.GridSystemObliqueMercatorLineType = SpatialReferenceClasses.GridCoordSystemObliqueMercatorLineType.Point And values.Count = 9 Then
+                    spcsXML = GetOrCreateNode(gridXML, "spcs")
+                    GetOrCreateNode(spcsXML, "spcszone").InnerText = values.Item(0)
+                    projXML = GetOrCreateNode(spcsXML, "obqmerc")
+                    GetOrCreateNode(projXML, "sfctrlin").InnerText = values.Item(1)
+                    Dim ptXML As XmlNode = GetOrCreateNode(projXML, "obqlpt")
+                    GetOrCreateNodes(ptXML, "obqllat", -1, 2)
+                    GetOrCreateNodes(ptXML, "obqllong", -1, 2)
+                    For i As Integer = 0 To 1
+                        GetOrCreateNodes(ptXML, "obqllat", i, 2).InnerText = values.Item(2 + i)
+                        GetOrCreateNodes(ptXML, "obqllong", i, 2).InnerText = values.Item(4 + i)
+                    Next
+                    SaveGridValues(projXML, New String() {"latprjo", "feast", "fnorth"}, gridCoord, 6)
+                End If
+            Case SpatialReferenceClasses.GridCoordSystemStatePlaneType.PolyConic
+                If values.Count = 5 Then
+                    spcsXML = GetOrCreateNode(gridXML, "spcs")
+                    GetOrCreateNode(spcsXML, "spcszone").InnerText = values.Item(0)
+                    projXML = GetOrCreateNode(spcsXML, "polycon")
+                    GetOrCreateNode(projXML, "longcm").InnerText = values.Item(2)
+                    GetOrCreateNode(projXML, "latprjo").InnerText = values.Item(1)
+                    SaveGridValues(projXML, New String() {"feast", "fnorth"}, gridCoord, 3)
+                End If
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes SystemDefinitionValues from index first on into the children of parentXML named by
+    ''' names, one value each.
+    ''' </summary>
+    Private Sub SaveGridValues(ByRef parentXML As XmlNode, ByVal names As String(), ByRef gridCoord As SpatialReferenceClasses.GridCoordinateSystem, ByVal first As Integer)
+        For i As Integer = 0 To names.Length - 1
+            GetOrCreateNode(parentXML, names(i)).InnerText = gridCoord.SystemDefinitionValues.Item(first + i)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Writes an ARC grid's zone and projection fields into gridXML. It reads them from
     ''' SystemDefinitionValues by position, so the list order is the contract.
     ''' </summary>
@@ -177,10 +310,10 @@ Partial Public Class MetadataMain
                 ' The six-value layout shifts every later field by one. Here longcm reads index 2,
                 ' latprjo 3, feast 4 and fnorth 5, where the five-value layout reads them from 1
                 ' to 4.
-                nodeXML = GetOrCreateNode(projXML, "stdparll")
+                nodeXML = GetOrCreateNodes(projXML, "stdparll", 0, 2)
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(0)
 
-                nodeXML = GetOrCreateNode(projXML, "stdparll")
+                nodeXML = GetOrCreateNodes(projXML, "stdparll", 1, 2)
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(1)
 
                 nodeXML = GetOrCreateNode(projXML, "longcm")
@@ -254,10 +387,10 @@ Partial Public Class MetadataMain
                 nodeXML = GetOrCreateNode(projXML, "fnorth")
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(4)
             ElseIf mapProj.SystemDefinitionValues.Count = 6 Then
-                nodeXML = GetOrCreateNode(projXML, "stdparll")
+                nodeXML = GetOrCreateNodes(projXML, "stdparll", 0, 2)
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(0)
 
-                nodeXML = GetOrCreateNode(projXML, "stdparll")
+                nodeXML = GetOrCreateNodes(projXML, "stdparll", 1, 2)
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(1)
 
                 nodeXML = GetOrCreateNode(projXML, "longcm")
@@ -414,10 +547,10 @@ Partial Public Class MetadataMain
                 nodeXML = GetOrCreateNode(projXML, "fnorth")
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(4)
             ElseIf mapProj.SystemDefinitionValues.Count = 6 Then
-                nodeXML = GetOrCreateNode(projXML, "stdparll")
+                nodeXML = GetOrCreateNodes(projXML, "stdparll", 0, 2)
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(0)
 
-                nodeXML = GetOrCreateNode(projXML, "stdparll")
+                nodeXML = GetOrCreateNodes(projXML, "stdparll", 1, 2)
                 nodeXML.InnerText = mapProj.SystemDefinitionValues.Item(1)
 
                 nodeXML = GetOrCreateNode(projXML, "longcm")

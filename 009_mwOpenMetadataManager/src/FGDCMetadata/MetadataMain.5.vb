@@ -108,13 +108,13 @@ Partial Public Class MetadataMain
                 ' Latitude of projection origin, false easting and false northing then use indexes
                 ' 5 to 7.
                 subParent = GetOrCreateNode(parent, "obqlpt")
-                node = GetOrCreateNode(subParent, "obqllat")
+                node = GetOrCreateNodes(subParent, "obqllat", 0, 2)
                 node.InnerText = mapProj.SystemDefinitionValues(1)
-                node = GetOrCreateNode(subParent, "obqllong")
+                node = GetOrCreateNodes(subParent, "obqllong", 0, 2)
                 node.InnerText = mapProj.SystemDefinitionValues(3)
-                node = GetOrCreateNode(subParent, "obqllat")
+                node = GetOrCreateNodes(subParent, "obqllat", 1, 2)
                 node.InnerText = mapProj.SystemDefinitionValues(2)
-                node = GetOrCreateNode(subParent, "obqllong")
+                node = GetOrCreateNodes(subParent, "obqllong", 1, 2)
                 node.InnerText = mapProj.SystemDefinitionValues(4)
 
                 node = GetOrCreateNode(parent, "latprjo")
@@ -344,17 +344,17 @@ Partial Public Class MetadataMain
                 ElseIf mapProj.SystemDefinitionParameterTypes(i) = "obqllat" Then
                     paramNodeParent = GetOrCreateNode(mapProjNode, "obqlpt")
 
-                    paramNode = GetOrCreateNode(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i))
+                    paramNode = GetOrCreateNodes(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i), 0, 2)
                     paramNode.InnerText = mapProj.SystemDefinitionValues(i)
                     ' Values are written in the order i, i+2, i+1, i+3, so each entry is followed
                     ' by the one two places after it. Example: with the block at 3..6, the writes
                     ' use indexes 3, 5, 4, 6.
-                    paramNode = GetOrCreateNode(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i + 2))
+                    paramNode = GetOrCreateNodes(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i + 2), 0, 2)
                     paramNode.InnerText = mapProj.SystemDefinitionValues(i + 2)
 
-                    paramNode = GetOrCreateNode(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i + 1))
+                    paramNode = GetOrCreateNodes(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i + 1), 1, 2)
                     paramNode.InnerText = mapProj.SystemDefinitionValues(i + 1)
-                    paramNode = GetOrCreateNode(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i + 3))
+                    paramNode = GetOrCreateNodes(paramNodeParent, mapProj.SystemDefinitionParameterTypes(i + 3), 1, 2)
                     paramNode.InnerText = mapProj.SystemDefinitionValues(i + 3)
                     ' Skips the three extra entries of the point block, so none of them is written
                     ' again as a plain parameter.
@@ -411,6 +411,74 @@ Partial Public Class MetadataMain
             For j = 0 To _EntityAndAttribute.OverviewDescriptions(i).DetailCitation.Count - 1
                 childNode = GetOrCreateNodes(parent, "eadetcit", j, _EntityAndAttribute.OverviewDescriptions(i).DetailCitation.Count)
                 childNode.InnerText = _EntityAndAttribute.OverviewDescriptions(i).DetailCitation(j)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes one detailed element per detailed description, in the element order
+    ''' PopulateDetailedDescription reads. Each domain writes the kind its DomainType names.
+    ''' </summary>
+    Private Sub SaveDetailedDescription(ByRef node As XmlNode)
+        Dim details As List(Of EntityAndAttributeClasses.EntityAttributeDetailedDescription) = _EntityAndAttribute.DetailedDescriptions
+        GetOrCreateNodes(node, "detailed", -1, details.Count)
+        For i As Integer = 0 To details.Count - 1
+            Dim detailXML As XmlNode = GetOrCreateNodes(node, "detailed", i, details.Count)
+            Dim typeXML As XmlNode = GetOrCreateNode(detailXML, "enttyp")
+            SaveText(typeXML, "enttypl", details(i).EntityType.Label)
+            SaveText(typeXML, "enttypd", details(i).EntityType.Definition)
+            SaveText(typeXML, "enttypds", details(i).EntityType.DefinitionSource)
+
+            Dim attrs As List(Of EntityAndAttributeClasses.Attribute) = details(i).Attributes
+            GetOrCreateNodes(detailXML, "attr", -1, attrs.Count)
+            For j As Integer = 0 To attrs.Count - 1
+                Dim attrXML As XmlNode = GetOrCreateNodes(detailXML, "attr", j, attrs.Count)
+                SaveText(attrXML, "attrlabl", attrs(j).Label)
+                SaveText(attrXML, "attrdef", attrs(j).Definition)
+                SaveText(attrXML, "attrdefs", attrs(j).DefinitionSource)
+
+                Dim domains As List(Of EntityAndAttributeClasses.AttributeDomain) = attrs(j).DomainList
+                GetOrCreateNodes(attrXML, "attrdomv", -1, domains.Count)
+                For k As Integer = 0 To domains.Count - 1
+                    Dim domXML As XmlNode = GetOrCreateNodes(attrXML, "attrdomv", k, domains.Count)
+                    Select Case domains(k).DomainType
+                        Case EntityAndAttributeClasses.AttributeDomainType.Enumerated
+                            GetOrCreateNodes(domXML, "edom", -1, domains(k).EnumeratedDomains.Count)
+                            For l As Integer = 0 To domains(k).EnumeratedDomains.Count - 1
+                                Dim edomXML As XmlNode = GetOrCreateNodes(domXML, "edom", l, domains(k).EnumeratedDomains.Count)
+                                SaveText(edomXML, "edomv", domains(k).EnumeratedDomains(l).Value)
+                                SaveText(edomXML, "edomvd", domains(k).EnumeratedDomains(l).ValueDefinition)
+                                SaveText(edomXML, "edomvds", domains(k).EnumeratedDomains(l).ValueDefinitionSource)
+                            Next
+                        Case EntityAndAttributeClasses.AttributeDomainType.Ranged
+                            Dim rdomXML As XmlNode = GetOrCreateNode(domXML, "rdom")
+                            SaveText(rdomXML, "rdommin", domains(k).RangeDomain.Minimum)
+                            SaveText(rdomXML, "rdommax", domains(k).RangeDomain.Maximum)
+                            SaveText(rdomXML, "attrunit", domains(k).RangeDomain.UnitsOfMeasure)
+                            SaveText(rdomXML, "attrmres", domains(k).RangeDomain.MeasurementResolution)
+                        Case EntityAndAttributeClasses.AttributeDomainType.Codeset
+                            Dim codeXML As XmlNode = GetOrCreateNode(domXML, "codesetd")
+                            SaveText(codeXML, "codesetn", domains(k).CodesetDomain.Name)
+                            SaveText(codeXML, "codesets", domains(k).CodesetDomain.Source)
+                        Case EntityAndAttributeClasses.AttributeDomainType.Unrepresentable
+                            SaveText(domXML, "udom", domains(k).UnrepresentableDomain)
+                    End Select
+                Next
+
+                Dim dates As List(Of EntityAndAttributeClasses.AttributeDate) = attrs(j).DateList
+                GetOrCreateNodes(attrXML, "begdatea", -1, dates.Count)
+                GetOrCreateNodes(attrXML, "enddatea", -1, dates.Count)
+                For k As Integer = 0 To dates.Count - 1
+                    GetOrCreateNodes(attrXML, "begdatea", k, dates.Count).InnerText = dates(k).BeginningDate
+                    GetOrCreateNodes(attrXML, "enddatea", k, dates.Count).InnerText = dates(k).EndingDate
+                Next
+
+                If attrs(j).AccuracyInformation.Value <> "" Or attrs(j).AccuracyInformation.Explanation <> "" Then
+                    Dim vaiXML As XmlNode = GetOrCreateNode(attrXML, "attrvai")
+                    SaveText(vaiXML, "attrva", attrs(j).AccuracyInformation.Value)
+                    SaveText(vaiXML, "attrvae", attrs(j).AccuracyInformation.Explanation)
+                End If
+                SaveText(attrXML, "attrmfrq", attrs(j).MeasurementFrequency)
             Next
         Next
     End Sub

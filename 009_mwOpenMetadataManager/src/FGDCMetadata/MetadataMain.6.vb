@@ -25,7 +25,7 @@ Partial Public Class MetadataMain
     ''' or one &lt;digform&gt; per digital order. A string field is skipped when it is empty; VB's
     ''' "&lt;&gt;" treats Nothing as "", so a null field is skipped the same way.
     ''' </summary>
-    Private Sub SaveStandardOrder(ByRef node As XmlNode, ByRef currDist As DistributionClasses.Distribution)
+    Private Sub SaveStandardOrder(ByRef node As XmlNode, ByRef currDist As Distribution)
 
         Dim currStdOrderNode As XmlNode ' current standard order node
         Dim currStdOrderProcNode As XmlNode ' current standard order process node
@@ -260,6 +260,60 @@ Partial Public Class MetadataMain
                 Next j
             End If
         Next i
+    End Sub
+
+    ''' <summary>
+    ''' Writes one distinfo per distribution, in the element order the Populate routines read.
+    ''' </summary>
+    Private Sub SaveDistribution(ByRef root As XmlNode)
+        GetOrCreateNodes(root, "distinfo", -1, _Distributions.Count)
+        For i As Integer = 0 To _Distributions.Count - 1
+            Dim distXML As XmlNode = GetOrCreateNodes(root, "distinfo", i, _Distributions.Count)
+            With _Distributions(i)
+                If .Distributor.Person <> "" Or .Distributor.Organization <> "" Then
+                    SaveContact(GetOrCreateNode(distXML, "distrib"), .Distributor)
+                End If
+                SaveText(distXML, "resdesc", .ResourceDescription)
+                SaveText(distXML, "distliab", .DistributionLiability)
+                SaveStandardOrder(distXML, _Distributions(i))
+                SaveText(distXML, "custom", .CustomOrderProcess)
+                SaveText(distXML, "techpreq", .TechnicalPrerequisites)
+                If .AvailableTimePeriod.TimePeriodType <> TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.Unknown Then
+                    SaveTimePeriod(GetOrCreateNode(distXML, "availabl"), .AvailableTimePeriod)
+                End If
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Fills _Reference from the first metainfo, the elements SaveMetadataRef writes.
+    ''' </summary>
+    Private Sub PopulateMetadataRef()
+        Dim metaXML As XmlNode = _XML.SelectSingleNode("//metainfo")
+        If metaXML Is Nothing Then Exit Sub
+
+        _Reference.Loaded = True
+        _Reference.MetadataDate = ReadText(metaXML, "metd", _Reference.MetadataDate)
+        _Reference.ReviewDate = ReadText(metaXML, "metrd", _Reference.ReviewDate)
+        _Reference.FutureReviewDate = ReadText(metaXML, "metfrd", _Reference.FutureReviewDate)
+        Dim cntXML As XmlNode = metaXML.SelectSingleNode("metc/cntinfo")
+        If cntXML IsNot Nothing Then PopulateContact(cntXML, _Reference.Contact)
+        _Reference.StandardName = ReadText(metaXML, "metstdn", _Reference.StandardName)
+        _Reference.StandardVersion = ReadText(metaXML, "metstdv", _Reference.StandardVersion)
+        _Reference.TimeConvention = ReadText(metaXML, "mettc", _Reference.TimeConvention)
+        _Reference.AccessConstraints = ReadText(metaXML, "metac", _Reference.AccessConstraints)
+        _Reference.UseConstraints = ReadText(metaXML, "metuc", _Reference.UseConstraints)
+        With _Reference.SecurityInformation
+            .ClassificationSystem = ReadText(metaXML, "metsi/metscs", .ClassificationSystem)
+            .Classification = ReadText(metaXML, "metsi/metsc", .Classification)
+            .HandlingDescription = ReadText(metaXML, "metsi/metshd", .HandlingDescription)
+        End With
+        For Each extXML As XmlNode In metaXML.SelectNodes("metextns")
+            Dim currExt As New ReferenceClasses.Extension(_Reference, Me)
+            ReadTextList(extXML, "onlink", currExt.OnlineLinkages)
+            currExt.ProfileName = ReadText(extXML, "metprof", currExt.ProfileName)
+            _Reference.Extensions.Add(currExt)
+        Next
     End Sub
 
     ''' <summary>

@@ -341,6 +341,93 @@ Partial Public Class MetadataMain
 
     End Sub
 
+    ''' <summary>
+    ''' Fills the citation from a citeinfo node, the elements SaveCitation writes. A larger work
+    ''' is read only into a citation that has one.
+    ''' </summary>
+    Private Sub PopulateCitation(ByRef citeXML As Xml.XmlNode, ByRef citation As FGDCMetadata.Shared.Citation)
+        ReadTextList(citeXML, "origin", citation.Originators)
+        citation.PublicationDate = ReadText(citeXML, "pubdate", citation.PublicationDate)
+        citation.PublicationTime = ReadText(citeXML, "pubtime", citation.PublicationTime)
+        citation.Title = ReadText(citeXML, "title", citation.Title)
+        citation.Edition = ReadText(citeXML, "edition", citation.Edition)
+        citation.DataPresentationFormat = ReadText(citeXML, "geoform", citation.DataPresentationFormat)
+        citation.SeriesInformation.SeriesName = ReadText(citeXML, "serinfo/sername", citation.SeriesInformation.SeriesName)
+        citation.SeriesInformation.IssueIdentification = ReadText(citeXML, "serinfo/issue", citation.SeriesInformation.IssueIdentification)
+        citation.PublicationInformation.PublicationPlace = ReadText(citeXML, "pubinfo/pubplace", citation.PublicationInformation.PublicationPlace)
+        citation.PublicationInformation.Publisher = ReadText(citeXML, "pubinfo/publish", citation.PublicationInformation.Publisher)
+        citation.OtherCitationDetails = ReadText(citeXML, "othercit", citation.OtherCitationDetails)
+        ReadTextList(citeXML, "onlink", citation.OnlineLinkages)
+
+        Dim lwXML As Xml.XmlNode = citeXML.SelectSingleNode("lworkcit/citeinfo")
+        If lwXML IsNot Nothing AndAlso citation.LargerWorkCitation IsNot Nothing Then
+            PopulateCitation(lwXML, citation.LargerWorkCitation)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Fills the contact from a cntinfo node, the elements SaveContact writes. cntperp makes the
+    ''' contact person-primary and cntorgp organization-primary.
+    ''' </summary>
+    Private Sub PopulateContact(ByRef contactXML As Xml.XmlNode, ByRef contact As FGDCMetadata.Shared.Contact)
+        Dim primXML As Xml.XmlNode = contactXML.SelectSingleNode("cntperp")
+        If primXML IsNot Nothing Then
+            contact.ContactType = ContactClasses.ContactType.PersonPrimary
+        Else
+            primXML = contactXML.SelectSingleNode("cntorgp")
+            If primXML IsNot Nothing Then contact.ContactType = ContactClasses.ContactType.OrgPrimary
+        End If
+        If primXML IsNot Nothing Then
+            contact.Person = ReadText(primXML, "cntper", contact.Person)
+            contact.Organization = ReadText(primXML, "cntorg", contact.Organization)
+        End If
+
+        contact.Position = ReadText(contactXML, "cntpos", contact.Position)
+        For Each addrXML As Xml.XmlNode In contactXML.SelectNodes("cntaddr")
+            Dim address As New ContactClasses.ContactAddress(contact, Me)
+            address.AddressType = ReadText(addrXML, "addrtype", address.AddressType)
+            ReadTextList(addrXML, "address", address.Addresses)
+            address.City = ReadText(addrXML, "city", address.City)
+            address.StateOrProvince = ReadText(addrXML, "state", address.StateOrProvince)
+            address.PostalCode = ReadText(addrXML, "postal", address.PostalCode)
+            address.Country = ReadText(addrXML, "country", address.Country)
+            contact.Addresses.Add(address)
+        Next
+        ReadTextList(contactXML, "cntvoice", contact.VoiceTelephoneNumbers)
+        ReadTextList(contactXML, "cnttdd", contact.TDDTTYNumbers)
+        ReadTextList(contactXML, "cntfax", contact.FaxNumbers)
+        ReadTextList(contactXML, "cntemail", contact.EmailAddresses)
+        contact.HoursOfService = ReadText(contactXML, "hours", contact.HoursOfService)
+        contact.ContactInstructions = ReadText(contactXML, "cntinst", contact.ContactInstructions)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the time period from a timeinfo node: sngdate gives one entry, rngdates two (begin
+    ''' and end) and mdattim one per sngdate, the layouts SaveTimePeriod writes.
+    ''' </summary>
+    Private Sub PopulateTimePeriod(ByRef TimeXML As Xml.XmlNode, ByRef TimePeriod As TimePeriodClasses.TimePeriodInfo)
+        Dim tmpXML As Xml.XmlNode = TimeXML.SelectSingleNode("sngdate")
+        If tmpXML IsNot Nothing Then
+            TimePeriod.TimePeriodType = TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.SingleDateTime
+            TimePeriod.AddTimePeriod(ReadText(tmpXML, "caldate", ""), ReadText(tmpXML, "time", ""))
+        End If
+
+        tmpXML = TimeXML.SelectSingleNode("rngdates")
+        If tmpXML IsNot Nothing Then
+            TimePeriod.TimePeriodType = TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.RangeDateTime
+            TimePeriod.AddTimePeriod(ReadText(tmpXML, "begdate", ""), ReadText(tmpXML, "begtime", ""))
+            TimePeriod.AddTimePeriod(ReadText(tmpXML, "enddate", ""), ReadText(tmpXML, "endtime", ""))
+        End If
+
+        tmpXML = TimeXML.SelectSingleNode("mdattim")
+        If tmpXML IsNot Nothing Then
+            TimePeriod.TimePeriodType = TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.MultipleDateTimes
+            For Each dateXML As Xml.XmlNode In tmpXML.SelectNodes("sngdate")
+                TimePeriod.AddTimePeriod(ReadText(dateXML, "caldate", ""), ReadText(dateXML, "time", ""))
+            Next
+        End If
+    End Sub
+
 
 End Class
 End Namespace

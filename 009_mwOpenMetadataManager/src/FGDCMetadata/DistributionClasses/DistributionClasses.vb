@@ -571,4 +571,38 @@ Public Class OfflineTransfer
     End Property
 End Class
 
+''' <summary>
+''' Recording capacity of offline media: the density units and any number of densities.
+''' </summary>
+Public Class OfflineRecordingCapacity
+    Dim _parent As OfflineTransfer
+    Dim _Root As MetadataMain
+
+    Private _RecordingDensityUnits As String = ""
+    Private _RecordingDensities As New List(Of String)
+
+    Public Sub New(ByRef parent As OfflineTransfer, ByRef Root As MetadataMain)
+        _parent = parent
+        _Root = Root
+    End Sub
+
+    Public Property RecordingDensityUnits() As String
+        Get
+            Return _RecordingDensityUnits
+        End Get
+        Set(ByVal Value As String)
+            _RecordingDensityUnits = Value
+        End Set
+    End Property
+
+    Public Property RecordingDensities() As List(Of String)
+        Get
+            Return _RecordingDensities
+        End Get
+        Set(ByVal Value As List(Of String))
+            _RecordingDensities = Value
+        End Set
+    End Property
+End Class
+
 End Namespace
