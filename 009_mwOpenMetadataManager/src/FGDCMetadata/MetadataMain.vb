@@ -167,7 +167,7 @@ Namespace FGDCMetadata
         Public Function GetOrCreateNode(ByRef parent As XmlNode, ByVal name As String) As XmlNode
             Dim node As XmlNode = parent.SelectSingleNode(name)
             If node Is Nothing Then
-                node = parent.AppendChild(_XML.CreateElement(name))
+                node = parent.AppendChild(parent.OwnerDocument.CreateElement(name))
             End If
             Return node
         End Function
@@ -183,7 +183,7 @@ Namespace FGDCMetadata
                 parent.RemoveChild(nodes(i))
             Next
             For i As Integer = nodes.Count To count - 1
-                Dim node As XmlNode = _XML.CreateElement(name)
+                Dim node As XmlNode = parent.OwnerDocument.CreateElement(name)
                 If i = 0 Then
                     parent.AppendChild(node)
                 Else
