@@ -86,8 +86,8 @@ Namespace FGDCMetadata
         End Sub
 
         ''' <summary>
-        ''' Writes the sections into the document, in the standard's order for elements it has to
-        ''' create, and saves it. Elements the model does not hold stay as they were read.
+        ''' Writes the sections into the document and saves it. Elements the model does not hold stay
+        ''' as they were read; a new record gets its sections in the standard's order.
         ''' </summary>
         Public Sub Save(ByVal Filename As String)
             Dim root As XmlNode = _XML.DocumentElement
@@ -105,12 +105,12 @@ Namespace FGDCMetadata
         End Sub
 
         ''' <summary>
-        ''' The document as indented XML text.
+        ''' The document as XML text, as Save writes it to a file.
         ''' </summary>
         Public Overrides Function ToString() As String
-            Dim sw As New IO.StringWriter
-            _XML.Save(sw)
-            Return sw.ToString
+            Dim ms As New IO.MemoryStream
+            _XML.Save(ms)
+            Return New IO.StreamReader(New IO.MemoryStream(ms.ToArray)).ReadToEnd
         End Function
 
         Public ReadOnly Property Errors() As Collection
