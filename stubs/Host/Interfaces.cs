@@ -136,6 +136,9 @@ namespace MapWindow.Interfaces
         // Display settings that the host keeps for each layer; the stand-in draws with its own.
         public LegendControl.ExpansionBoxCustomHeight ExpansionBoxCustomHeightFunction { get; set; }
         public LegendControl.ExpansionBoxCustomRenderer ExpansionBoxCustomRenderFunction { get; set; }
+        public bool ExpansionBoxForceAllowed { get; set; }
+        public bool UseTransparentColor { get; set; }
+        public bool SkipOverDuringSave { get; set; }
         public bool UseDynamicVisibility { get; set; }
         public Extents DynamicVisibilityExtents { get; set; }
         public Color ImageTransparentColor { get; set; }
@@ -434,7 +437,7 @@ namespace MapWindow.Interfaces
             _bar.Panels.Insert(Math.Min(Position, _bar.Panels.Count), panel);
             return panel;
         }
-        public void RemovePanel(StatusBarPanel Panel) { _bar.Panels.Remove(Panel); }
+        public void RemovePanel(StatusBarPanel Panel) { _bar.Panels.Remove(Panel); _bar.Invalidate(); } // Mono does not repaint by itself
         public int ProgressBarValue { get { return _progress.Value; } set { _progress.Value = Math.Max(0, Math.Min(100, value)); } }
         public bool ShowProgressBar { get { return _progress.Visible; } set { _progress.Visible = value; } }
         public void ResizeProgressBar() { _progress.Left = _bar.Width - _progress.Width - 20; }

@@ -196,6 +196,7 @@ namespace Host
             _legend.SelectedItem = Layers[Layers.CurrentLayer];
             _fillingLegend = false;
             Map.Invalidate();
+            _legend.Invalidate(); // else Mono leaves the check boxes of moved layers unpainted
         }
 
         private void AddLayerDialog()
