@@ -322,7 +322,7 @@ namespace EvteRel.DataSources.Classes
             result.Columns.Add(idColumn);
             result.PrimaryKey = new DataColumn[] { idColumn };
 
-            for (int x = 0; x < numCols - 1; x++)
+            for (int x = 0; x < numCols; x++)
             {
                 DataColumn column = new DataColumn();
                 column.DataType = convertType(sf.get_Field(x).Type);
@@ -336,10 +336,10 @@ namespace EvteRel.DataSources.Classes
             result.BeginLoadData();
             for (int x = 0; x < numRows; x++)
             {
-                Object[] rowValues = new Object[numCols];
+                Object[] rowValues = new Object[numCols + 1];
                 DataRow dataRow = result.NewRow();
                 rowValues[0] = x;
-                for (int y = 0; y < numCols - 1; y++)
+                for (int y = 0; y < numCols; y++)
                 {
                     // Shapefile values go in as strings, and the DataTable converts them to each
                     // column's type.

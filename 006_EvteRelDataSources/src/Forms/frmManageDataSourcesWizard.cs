@@ -398,11 +398,8 @@ namespace EvteRel.DataSources.Forms
             {
                 string fname = dialog.FileName;
                 txtFileOpen.Text = fname;
-                // Store the directory
-                int i = fname.LastIndexOf("\\");
-                // The folder is everything before the last backslash, e.g. "C:\data\map.xls" gives
-                // index 7 and "C:\data".
-                string startdir = fname.Substring(0, i);
+                // Store the directory, e.g. "C:\data\map.xls" gives "C:\data".
+                string startdir = Path.GetDirectoryName(fname);
                 // Save last used directory
                 CommonFunctions.Classes.Registry.WriteSettings(this.Name, sKeyName, startdir);
             }
