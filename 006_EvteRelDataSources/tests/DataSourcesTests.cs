@@ -1,5 +1,4 @@
 using System;
-using System.Collections.Generic;
 using System.Data;
 using System.Diagnostics;
 using System.IO;
@@ -21,7 +20,8 @@ namespace EvteRel.DataSources.Tests
 {
     /// <summary>
     /// The host stand-in with the plug-in, and a layer of three squares: CODE A, B, C; NAME
-    /// Apple, Banana, Kiwi; AREA 100, 200, 300. owners.xls links CODE to its sheet Owners.
+    /// Apple, Banana, Kiwi; AREA 100, 200, 300. owners.xls has the sheets Owners (PARCEL, OWNER,
+    /// VALUE: B, A and D) and Notes.
     /// </summary>
     public class DataSourcesTests : IDisposable
     {
