@@ -415,7 +415,10 @@ namespace MapWindow.Interfaces
                 if (ext == null) { ext = new Extents(); ext.SetBounds(e.xMin, e.yMin, 0, e.xMax, e.yMax, 0); }
                 else ext.SetBounds(Math.Min(ext.xMin, e.xMin), Math.Min(ext.yMin, e.yMin), 0, Math.Max(ext.xMax, e.xMax), Math.Max(ext.yMax, e.yMax), 0);
             }
-            if (ext != null) Extents = ext;
+            if (ext == null) return;
+            double pad = Math.Max(ext.xMax - ext.xMin, ext.yMax - ext.yMin) / 20;
+            ext.SetBounds(ext.xMin - pad, ext.yMin - pad, 0, ext.xMax + pad, ext.yMax + pad, 0);
+            Extents = ext;
         }
 
         // The stand-in draws at once, so locking the map or legend changes nothing.

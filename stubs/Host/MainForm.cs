@@ -97,7 +97,11 @@ namespace Host
             Application.EnableVisualStyles();
             var form = new MainForm();
             form.LoadPlugins(AppDomain.CurrentDomain.BaseDirectory);
-            form.Shown += (s, e) => { foreach (string file in args) form.Layers.Add(Path.GetFullPath(file)); };
+            form.Shown += (s, e) =>
+            {
+                foreach (string file in args) form.Layers.Add(Path.GetFullPath(file));
+                form.View.ZoomToFullExtent();
+            };
             Application.Run(form);
         }
 
