@@ -56,6 +56,7 @@ Partial Class frmViewMetadata
         Me.ColorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
         Me.panelBoundingBox.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
@@ -360,4 +361,5 @@ Partial Class frmViewMetadata
     Friend WithEvents FGDCFAQToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FGDCESRIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FGDCGeographyNetworkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
 End Class

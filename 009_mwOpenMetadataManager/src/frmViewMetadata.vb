@@ -36,6 +36,10 @@ Public Class frmViewMetadata
     ''' Starts as AsText, the zero value, which matches the text box being visible in the designer.
     ''' </summary>
     Private _CurrViewAsType As ViewAsType
+    ''' <summary>
+    ''' How much of the text the pages printed so far hold.
+    ''' </summary>
+    Private _PrintedChars As Integer
 
     'Declare public properties
     Public Property Metadata() As FGDCMetadata.MetadataMain
@@ -146,7 +150,7 @@ Public Class frmViewMetadata
             procNode = XMLDoc.CreateProcessingInstruction("xml-stylesheet", "type=""text/xsl"" href=""" & StyleSheetPath & """")
 
             'See if the processing instruction exists
-            existNode = XMLDoc.SelectSingleNode("xml-stylesheet")
+            existNode = XMLDoc.SelectSingleNode("processing-instruction('xml-stylesheet')")
 
             'If it does not exist it needs to be inserted
             If existNode Is Nothing Then
@@ -208,35 +212,35 @@ Public Class frmViewMetadata
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc.xsl"
 
         'Enable the menu item if the stylesheet exists
         FGDCDefaultToolStripMenuItem.Enabled = System.IO.File.Exists(filepath)
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_classic.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_classic.xsl"
 
         'Enable the menu item if the stylesheet exists
         FGDCClassicToolStripMenuItem.Enabled = System.IO.File.Exists(filepath)
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_faq.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_faq.xsl"
 
         'Enable the menu item if the stylesheet exists
         FGDCFAQToolStripMenuItem.Enabled = System.IO.File.Exists(filepath)
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_esri.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_esri.xsl"
 
         'Enable the menu item if the stylesheet exists
         FGDCESRIToolStripMenuItem.Enabled = System.IO.File.Exists(filepath)
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_geography_network.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_geography_network.xsl"
 
         'Enable the menu item if the stylesheet exists
         FGDCGeographyNetworkToolStripMenuItem.Enabled = System.IO.File.Exists(filepath)
@@ -355,13 +359,12 @@ Public Class frmViewMetadata
 
         'Declare method variables
         Dim dlgSetup As New System.Windows.Forms.PageSetupDialog
-        Dim printDoc As New Printing.PrintDocument
 
         'Set the properties of the print document
-        printDoc.DocumentName = txtMain.Text
+        PrintDocument1.DocumentName = txtMain.Text
 
         'Set the document of the dialog box
-        dlgSetup.Document = printDoc
+        dlgSetup.Document = PrintDocument1
 
         'Show the dialog
         dlgSetup.ShowDialog()
@@ -371,19 +374,49 @@ Public Class frmViewMetadata
 
         'Declare method variables
         Dim dlgPrint As New System.Windows.Forms.PrintDialog
-        Dim myDoc As New Printing.PrintDocument
 
         'Set the properties of the dialog
         dlgPrint.AllowPrintToFile = True
 
         'Set the properties of the print document
-        myDoc.DocumentName = txtMain.Text
+        PrintDocument1.DocumentName = txtMain.Text
 
         'Set the document of the dialog box
-        dlgPrint.Document = myDoc
+        dlgPrint.Document = PrintDocument1
 
         'Show the dialog - if they select ok, then print it
-        If dlgPrint.ShowDialog() = Windows.Forms.DialogResult.OK Then myDoc.Print()
+        If dlgPrint.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
+
+    End Sub
+    ''' <summary>
+    ''' Prints as much of the text as fits the page's margins in the text box's font, and asks for
+    ''' another page while text remains.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+
+        'Declare method variables
+        Dim charsOnPage As Integer
+        Dim linesOnPage As Integer
+        Dim area As RectangleF
+
+        'Work in points, from margins in hundredths of an inch: Mono's PostScript output places
+        'text in points whatever the page unit
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        area = New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, _
+            e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+
+        'Measure the rest of the text against the page
+        e.Graphics.MeasureString(txtMain.Text.Substring(_PrintedChars), txtMain.Font, area.Size, _
+            StringFormat.GenericTypographic, charsOnPage, linesOnPage)
+
+        'Print the part that fits
+        e.Graphics.DrawString(txtMain.Text.Substring(_PrintedChars, charsOnPage), txtMain.Font, Brushes.Black, _
+            area, StringFormat.GenericTypographic)
+
+        'Move on, and start from the top again once the last page is printed
+        _PrintedChars += charsOnPage
+        e.HasMorePages = _PrintedChars < txtMain.Text.Length
+        If Not e.HasMorePages Then _PrintedChars = 0
 
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -495,7 +528,7 @@ Public Class frmViewMetadata
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc.xsl"
 
         'Load it into the document
         panelBoundingBox.Visible = False
@@ -521,7 +554,7 @@ Public Class frmViewMetadata
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_classic.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_classic.xsl"
 
         'Load it into the document
         panelBoundingBox.Visible = False
@@ -547,7 +580,7 @@ Public Class frmViewMetadata
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_faq.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_faq.xsl"
 
         'Load it into the document
         panelBoundingBox.Visible = False
@@ -573,7 +606,7 @@ Public Class frmViewMetadata
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_esri.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_esri.xsl"
 
         'Load it into the document
         panelBoundingBox.Visible = False
@@ -599,7 +632,7 @@ Public Class frmViewMetadata
 
         'Build the path to the stylesheet
         filepath = System.IO.Path.GetDirectoryName(assy.Location) & _
-            System.IO.Path.DirectorySeparatorChar & "stylesheets\fgdc_geography_network.xsl"
+            System.IO.Path.DirectorySeparatorChar & "stylesheets" & System.IO.Path.DirectorySeparatorChar & "fgdc_geography_network.xsl"
 
         'Load it into the document
         panelBoundingBox.Visible = False
