@@ -442,7 +442,7 @@ Partial Public Class frmEditMetadata
             txtbxAttrDomRangeMin.Text = ""
             txtbxAttrDomRangeMin.Enabled = False
             txtbxAttrDomRangeMax.Text = ""
-            txtbxAttrDomRangeUnitOfMeasure.Enabled = False
+            txtbxAttrDomRangeMax.Enabled = False
             txtbxAttrDomRangeUnitOfMeasure.Text = ""
             txtbxAttrDomRangeUnitOfMeasure.Enabled = False
             txtbxAttrDomRangeMeasureResolution.Text = ""
@@ -473,6 +473,7 @@ Partial Public Class frmEditMetadata
             Select Case _Metadata.EntityAndAttribute.DetailedDescriptions(itmslctrCurrDetailedDescription.SelectedIndex).Attributes(itmslctrCurrAttribute.SelectedIndex).DomainList(itmslctrCurrAttrDomain.SelectedIndex).DomainType
                 Case FGDCMetadata.EntityAndAttributeClasses.AttributeDomainType.Enumerated
                     rdobtnAttrDomainEnumerated.Checked = True
+                    itmslctrCurrEnumerated.Enabled = True
 
                     ' The enumerated item count is set before loading the items, because
                     ' LoadEAEnumeratedDomainItems reads 0 as "no items".

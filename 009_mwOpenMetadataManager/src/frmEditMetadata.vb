@@ -131,10 +131,8 @@ Partial Public Class frmEditMetadata
             InitializeSRGeodetic()
             InitializeSRVertical()
         End If
-        If pnlEntitiesOverview.Controls.Count > 0 Then
-            InitializeEAOverview()
-            InitializeEADetailed()
-        End If
+        InitializeEAOverview()
+        InitializeEADetailed()
         If pnlDistribution.Controls.Count > 0 Then
             InitializeDistributions()
             InitializeMRGeneral()
