@@ -4,10 +4,6 @@ Imports System.Windows.Forms
 Imports mwOpenMetadataManagerControls
 Imports mwOpenMetadataManager.FGDCMetadata.EntityAndAttributeClasses
 
-' The editor tests each open forms and close every open form when done; Windows Forms under Mono
-' takes one form test at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The Entity and Attribute panels of the editor (Overview and Detailed), used through their own
 ''' controls and handlers: the item selectors' buttons and track bars, the text boxes and the
