@@ -330,7 +330,7 @@ Partial Public Class frmEditMetadata
         End If
     End Sub
 
-    Private Sub rdobtnOrderDigital_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rdobtnOrderDigital_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rdobtnOrderDigital.MouseClick
         If Me.itmslctrCurrDistribution.SelectedIndex <> -1 And Me.itmslctrCurrOrder.SelectedIndex <> -1 Then
             If _Metadata.Distributions.Item(itmslctrCurrDistribution.SelectedIndex).StandardOrderProcess.Item(itmslctrCurrOrder.SelectedIndex).ProcessType <> FGDCMetadata.DistributionClasses.OrderProcessType.Digital Then
                 _Metadata.Distributions.Item(itmslctrCurrDistribution.SelectedIndex).StandardOrderProcess.Item(itmslctrCurrOrder.SelectedIndex).ProcessType = FGDCMetadata.DistributionClasses.OrderProcessType.Digital
@@ -343,35 +343,35 @@ Partial Public Class frmEditMetadata
         End If
     End Sub
 
-    Private Sub txtbxOrderFees_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtbxOrderFees_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxOrderFees.TextChanged
         If Me.itmslctrCurrDistribution.SelectedIndex <> -1 And Me.itmslctrCurrOrder.SelectedIndex <> -1 Then
             _Metadata.Distributions.Item(itmslctrCurrDistribution.SelectedIndex).StandardOrderProcess.Item(itmslctrCurrOrder.SelectedIndex).Fees = txtbxOrderFees.Text
             SetChanged(True)
         End If
     End Sub
 
-    Private Sub txtbxOrderTurnaround_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtbxOrderTurnaround_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxOrderTurnaround.TextChanged
         If Me.itmslctrCurrDistribution.SelectedIndex <> -1 And Me.itmslctrCurrOrder.SelectedIndex <> -1 Then
             _Metadata.Distributions.Item(itmslctrCurrDistribution.SelectedIndex).StandardOrderProcess.Item(itmslctrCurrOrder.SelectedIndex).Turnaround = txtbxOrderTurnaround.Text
             SetChanged(True)
         End If
     End Sub
 
-    Private Sub txtbxOrderInstructions_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtbxOrderInstructions_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxOrderInstructions.TextChanged
         If Me.itmslctrCurrDistribution.SelectedIndex <> -1 And Me.itmslctrCurrOrder.SelectedIndex <> -1 Then
             _Metadata.Distributions.Item(itmslctrCurrDistribution.SelectedIndex).StandardOrderProcess.Item(itmslctrCurrOrder.SelectedIndex).OrderingInstructions = txtbxOrderInstructions.Text
             SetChanged(True)
         End If
     End Sub
 
-    Private Sub txtbxNonDigital_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtbxNonDigital_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxNonDigital.TextChanged
         ' In a single-line If, statements joined by a colon all belong to the Then part.
         ' SetChanged runs only when both selections exist.
         If Me.itmslctrCurrDistribution.SelectedIndex <> -1 And Me.itmslctrCurrOrder.SelectedIndex <> -1 Then _
             _Metadata.Distributions.Item(itmslctrCurrDistribution.SelectedIndex).StandardOrderProcess.Item(itmslctrCurrOrder.SelectedIndex).NonDigitalOrder = txtbxNonDigital.Text : SetChanged(True)
     End Sub
 
-    Private Sub btnDigitalOrderDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDigitalOrderDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDigitalOrderDetails.Click
         If Me.itmslctrCurrDistribution.SelectedIndex <> -1 And Me.itmslctrCurrOrder.SelectedIndex <> -1 Then
             Dim frmDigitalStdOrder As New frmDigitalStandardOrder
             frmDigitalStdOrder.Base = _Metadata

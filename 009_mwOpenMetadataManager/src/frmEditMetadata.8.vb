@@ -232,9 +232,10 @@ Partial Public Class frmEditMetadata
 
         _DisableChange = True
 
-        ' Only the extension count is passed to the selector here. The fields for the current
+        ' The extension count is passed to the selector here. The fields for the current
         ' profile are filled by LoadMRExtensions.
         itmslctrCurrMetadataExtension.Maximum = _Metadata.Reference.Extensions.Count
+        LoadMRExtensions()
 
         _DisableChange = False
 

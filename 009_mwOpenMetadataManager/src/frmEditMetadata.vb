@@ -135,11 +135,9 @@ Partial Public Class frmEditMetadata
             InitializeEAOverview()
             InitializeEADetailed()
         End If
-        If pnlDistribution.Controls.Count > 0 Then
-            InitializeDistributions()
-            InitializeMRGeneral()
-            InitializeMRExtensions()
-        End If
+        InitializeDistributions()
+        InitializeMRGeneral()
+        InitializeMRExtensions()
 
         SetChanged(False)
 
