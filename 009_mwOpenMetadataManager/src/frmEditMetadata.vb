@@ -133,11 +133,9 @@ Partial Public Class frmEditMetadata
         End If
         InitializeEAOverview()
         InitializeEADetailed()
-        If pnlDistribution.Controls.Count > 0 Then
-            InitializeDistributions()
-            InitializeMRGeneral()
-            InitializeMRExtensions()
-        End If
+        InitializeDistributions()
+        InitializeMRGeneral()
+        InitializeMRExtensions()
 
         SetChanged(False)
 
