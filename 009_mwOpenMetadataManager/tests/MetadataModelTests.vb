@@ -397,6 +397,35 @@ Public Class MetadataModelTests
     End Sub
 
     <Fact>
+    Public Sub ATimePeriodThatChangesItsTypeIsSavedAsTheNewTypeOnly()
+        Dim m As MetadataMain = RoundTrip(Sub(md)
+                                              With md.Identification.TimePeriod.TimePeriodInfo
+                                                  .TimePeriodType = TimePeriodTypes.SingleDateTime
+                                                  .TimePeriods.Clear()
+                                                  .AddTimePeriod("2009", "")
+                                              End With
+                                          End Sub)
+
+        With m.Identification.TimePeriod.TimePeriodInfo
+            Assert.Equal(TimePeriodTypes.SingleDateTime, .TimePeriodType)
+            Assert.Equal("2009", .TimePeriods.Single().CalendarDate)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub AContactThatChangesItsPrimaryIsSavedInTheNewFormOnly()
+        Dim m As MetadataMain = RoundTrip(Sub(md) md.Identification.Contact.ContactType = [Shared].ContactClasses.ContactType.PersonPrimary)
+
+        Assert.Equal([Shared].ContactClasses.ContactType.PersonPrimary, m.Identification.Contact.ContactType)
+        Assert.Equal("Jane Mapper", m.Identification.Contact.Person)
+        Dim doc As New XmlDocument
+        doc.Load(Path.Combine(mDir, "saved.xml"))
+        Dim cntinfo As XmlNode = doc.SelectSingleNode("/metadata/idinfo/ptcontac/cntinfo")
+        Assert.Equal("cntperp", cntinfo.FirstChild.Name)
+        Assert.Null(cntinfo.SelectSingleNode("cntorgp"))
+    End Sub
+
+    <Fact>
     Public Sub LoadingAMissingFileCreatesAnEmptyRecord()
         Dim filename As String = Path.Combine(mDir, "new.shp.xml")
         Dim m As New MetadataMain

@@ -164,6 +164,9 @@ Partial Public Class MetadataMain
             ' The wrapper is requested only when a name or organization is present, which keeps an
             ' empty cntperp out of the output.
             If contact.Person <> "" Or contact.Organization <> "" Then
+                ' A contact that was organization-primary swaps its wrapper in place.
+                Dim oldWrapper As Xml.XmlNode = COnNode.SelectSingleNode("cntorgp")
+                If oldWrapper IsNot Nothing Then COnNode.ReplaceChild(COnNode.OwnerDocument.CreateElement("cntperp"), oldWrapper)
                 Dim cntperp As Xml.XmlNode = GetOrCreateNode(COnNode, "cntperp")
                 If contact.Person <> "" Then
                     Dim cntnode As Xml.XmlNode = GetOrCreateNode(cntperp, "cntper")
@@ -177,6 +180,9 @@ Partial Public Class MetadataMain
             End If
         ElseIf contact.ContactType = ContactClasses.ContactType.OrgPrimary Then
             If contact.Person <> "" Or contact.Organization <> "" Then
+                ' A contact that was person-primary swaps its wrapper in place.
+                Dim oldWrapper As Xml.XmlNode = COnNode.SelectSingleNode("cntperp")
+                If oldWrapper IsNot Nothing Then COnNode.ReplaceChild(COnNode.OwnerDocument.CreateElement("cntorgp"), oldWrapper)
                 Dim cntorgp As Xml.XmlNode = GetOrCreateNode(COnNode, "cntorgp")
                 If contact.Organization <> "" Then
                     Dim cntnode As Xml.XmlNode = GetOrCreateNode(cntorgp, "cntorg")
@@ -279,6 +285,8 @@ Partial Public Class MetadataMain
     ''' </summary>
     Private Sub SaveTimePeriod(ByRef TimeXML As Xml.XmlNode, ByRef TimePeriod As TimePeriodClasses.TimePeriodInfo)
         Dim tiNode As Xml.XmlNode = GetOrCreateNode(TimeXML, "timeinfo")
+        ' The period is written anew, so a period whose type changed keeps no element of its old type.
+        tiNode.RemoveAll()
         If TimePeriod.TimePeriodType = TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.SingleDateTime Then
             ' A single date is written only when exactly one period is held. Any other count
             ' writes nothing here.
