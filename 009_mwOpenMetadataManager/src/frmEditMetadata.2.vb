@@ -61,6 +61,19 @@ Partial Public Class frmEditMetadata
         _DisableChange = False
     End Sub
 
+    ''' <summary>
+    ''' Checks the radio button of the stored period type (none for a new record, whose type is
+    ''' Unknown) and fills currentness and the type's panel.
+    ''' </summary>
+    Private Sub InitializeIDTimePeriod()
+        _DisableChange = True
+        cmbxCurrentnessReference.Text = _Metadata.Identification.TimePeriod.Currentness
+        rdobtnSingleDateTime.Checked = _Metadata.Identification.TimePeriod.TimePeriodInfo.TimePeriodType = FGDCMetadata.Shared.TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.SingleDateTime
+        rdobtnRangeDateTime.Checked = _Metadata.Identification.TimePeriod.TimePeriodInfo.TimePeriodType = FGDCMetadata.Shared.TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.RangeDateTime
+        rdobtnMultipleDateTime.Checked = _Metadata.Identification.TimePeriod.TimePeriodInfo.TimePeriodType = FGDCMetadata.Shared.TimePeriodClasses.TimePeriodInfo.TimePeriodTypes.MultipleDateTimes
+        showhideIDTimePeriod()
+    End Sub
+
     Private Sub rdobtnSingleDateTime_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rdobtnSingleDateTime.MouseClick
         If _Metadata IsNot Nothing Then
             ' Clicking the type that is already selected changes nothing, so existing dates are
@@ -193,6 +206,11 @@ Partial Public Class frmEditMetadata
         cmbxUpdateFreq.Text = _Metadata.Identification.Status.UpdateFrequency
 
         _DisableChange = False
+    End Sub
+
+    Private Sub cmbxProgress_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbxProgress.TextChanged
+        _Metadata.Identification.Status.Progress = cmbxProgress.Text
+        SetChanged(True)
     End Sub
 
     Private Sub cmbxUpdateFreq_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbxUpdateFreq.TextChanged

@@ -56,6 +56,7 @@ Partial Public Class frmEditMetadata
         ' The entry is removed before the reload so the loader reads the shortened list.
         _Metadata.Identification.Keywords.ThemeKeywords.RemoveAt(IndexDeleted)
         LoadThemeKeywords()
+        _DisableChange = False
         SetChanged(True)
 
     End Sub
@@ -137,6 +138,7 @@ Partial Public Class frmEditMetadata
         _DisableChange = True
         _Metadata.Identification.Keywords.PlaceKeywords.RemoveAt(IndexDeleted)
         LoadPlaceKeywords()
+        _DisableChange = False
         SetChanged(True)
 
     End Sub
@@ -209,6 +211,7 @@ Partial Public Class frmEditMetadata
         _DisableChange = True
         _Metadata.Identification.Keywords.StratumKeywords.RemoveAt(IndexDeleted)
         LoadStratumKeywords()
+        _DisableChange = False
         SetChanged(True)
 
     End Sub
@@ -281,6 +284,7 @@ Partial Public Class frmEditMetadata
         _DisableChange = True
         _Metadata.Identification.Keywords.TemporalKeywords.RemoveAt(IndexDeleted)
         LoadTemporalKeywords()
+        _DisableChange = False
         SetChanged(True)
 
     End Sub
@@ -483,6 +487,7 @@ Partial Public Class frmEditMetadata
         _DisableChange = True
         _Metadata.Identification.BrowseGraphics.RemoveAt(IndexDeleted)
         LoadBrowseGraphics()
+        _DisableChange = False
         SetChanged(True)
 
     End Sub
@@ -555,7 +560,7 @@ Partial Public Class frmEditMetadata
         txtbxSecurityClassificationSystem.Text = _Metadata.Identification.SecurityInfo.ClassificationSystem
         cmbxSecurityClassification.Text = _Metadata.Identification.SecurityInfo.Classification
         txtbxSecHandlingDescription.Text = _Metadata.Identification.SecurityInfo.HandlingDescription
-        _DisableChange = True
+        _DisableChange = False
 
     End Sub
 

@@ -103,19 +103,18 @@ Partial Public Class frmEditMetadata
 
         ' Each group waits for its section's panels to be laid out (issues 9 to 13); the section
         ' removes its If when its panels exist.
-        If pnlStatus.Controls.Count > 0 Then
-            InitializeIDStatus()
-            InitializeIDSpatialDomain()
-            InitializeIDKeywords()
-            InitializeIDAccessConstraint()
-            InitializeIDUseConstraint()
-            InitializeIDPointOfContact()
-            InitializeIDBrowseGraphics()
-            InitializeIDDatasetCredit()
-            InitializeIDSecurity()
-            InitializeIDEnvironment()
-            InitializeIDCrossRef()
-        End If
+        InitializeIDTimePeriod()
+        InitializeIDStatus()
+        InitializeIDSpatialDomain()
+        InitializeIDKeywords()
+        InitializeIDAccessConstraint()
+        InitializeIDUseConstraint()
+        InitializeIDPointOfContact()
+        InitializeIDBrowseGraphics()
+        InitializeIDDatasetCredit()
+        InitializeIDSecurity()
+        InitializeIDEnvironment()
+        InitializeIDCrossRef()
         If pnlAttrAccuracy.Controls.Count > 0 Then
             InitializeDQAttrAccuracy()
             InitializeDQConsistency()
