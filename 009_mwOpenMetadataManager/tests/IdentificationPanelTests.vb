@@ -3,9 +3,6 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports mwOpenMetadataManagerControls
 
-' The editor tests dispose every open form, so test classes must not run side by side.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The Identification panels of the editor, filled from a copy of roads.shp.xml and edited
 ''' through their own controls, selectors and Apply.
