@@ -268,7 +268,7 @@ Partial Public Class frmEditMetadata
     Private Sub itmslctrCurrTerm_ItemSelected(ByVal IndexSelected As Integer) Handles itmslctrCurrTerm.ItemSelected
         _DisableChange = True
         LoadDirectSpatialRefVectorTerms()
-        _DisableChange = True
+        _DisableChange = False
     End Sub
 
     Private Sub itmslctrCurrTerm_ItemAdded() Handles itmslctrCurrTerm.ItemAdded

@@ -374,53 +374,53 @@ Partial Public Class frmEditMetadata
     'Horizontal: Planar coordinate representation
     Private Sub txtbxCoordRepAbscissaResolution_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxCoordRepAbscissaResolution.TextChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        txtbxCoordRepAbscissaResolution.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.CoordinateRepresentation.AbscissaResolution
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.CoordinateRepresentation.AbscissaResolution = txtbxCoordRepAbscissaResolution.Text
         SetChanged(True)
     End Sub
 
     Private Sub txtbxCoordRepOrdinateResolution_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxCoordRepOrdinateResolution.TextChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        txtbxCoordRepOrdinateResolution.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.CoordinateRepresentation.OrdinateResolution
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.CoordinateRepresentation.OrdinateResolution = txtbxCoordRepOrdinateResolution.Text
         SetChanged(True)
     End Sub
 
     Private Sub txtxDistBearDistanceResolution_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtxDistBearDistanceResolution.TextChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        txtxDistBearDistanceResolution.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.DistanceResolution
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.DistanceResolution = txtxDistBearDistanceResolution.Text
         SetChanged(True)
     End Sub
 
     Private Sub txtxDistBearBearingResolution_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtxDistBearBearingResolution.TextChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        txtxDistBearBearingResolution.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingResolution
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingResolution = txtxDistBearBearingResolution.Text
         SetChanged(True)
     End Sub
 
     Private Sub cmbxDistBearBearingUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbxDistBearBearingUnits.SelectedIndexChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        cmbxDistBearBearingUnits.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingUnits
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingUnits = cmbxDistBearBearingUnits.Text
         SetChanged(True)
     End Sub
 
     Private Sub cmbxDistBearBearingDirection_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbxDistBearBearingDirection.SelectedIndexChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        cmbxDistBearBearingDirection.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingReferenceDirection
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingReferenceDirection = cmbxDistBearBearingDirection.Text
         SetChanged(True)
     End Sub
 
     Private Sub cmbxDistBearBearingMeridian_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbxDistBearBearingMeridian.SelectedIndexChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        cmbxDistBearBearingMeridian.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingReferenceMeridian
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceBearingRepresentation.BearingReferenceMeridian = cmbxDistBearBearingMeridian.Text
         SetChanged(True)
     End Sub
 
     Private Sub cmbxPlanarDistanceUnits_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbxPlanarDistanceUnits.TextChanged
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
-        cmbxPlanarDistanceUnits.Text = _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceUnits
+        _Metadata.SpatialReference.HorizontalCoordSystem.PlanarSystem(itmslctrCurrPlanar.SelectedIndex).PlanarCoordinateInfo.DistanceUnits = cmbxPlanarDistanceUnits.Text
         SetChanged(True)
     End Sub
 
-    Private Sub btnEncodingDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEncodingDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHorizontalEncodingDetails.Click
         If itmslctrCurrPlanar.SelectedIndex = -1 Then Exit Sub
         Dim frmEncodingDetails As New frmPlanarEncoding
         frmEncodingDetails.Base = _Metadata

@@ -124,13 +124,11 @@ Partial Public Class frmEditMetadata
             InitializeDQLineage()
             InitializeDQCloudCover()
         End If
-        If pnlIndirectSpatialRef.Controls.Count > 0 Then
-            InitializeDOIndirect()
-            InitializeDODirect()
-            InitializeSRHorizontal()
-            InitializeSRGeodetic()
-            InitializeSRVertical()
-        End If
+        InitializeDOIndirect()
+        InitializeDODirect()
+        InitializeSRHorizontal()
+        InitializeSRGeodetic()
+        InitializeSRVertical()
         If pnlEntitiesOverview.Controls.Count > 0 Then
             InitializeEAOverview()
             InitializeEADetailed()
