@@ -426,6 +426,22 @@ Public Class MetadataModelTests
     End Sub
 
     <Fact>
+    Public Sub ADirectReferenceOrAHorizontalSystemThatChangesItsKindIsSavedAsTheNewKindOnly()
+        Dim m As MetadataMain = RoundTrip(
+            Sub(md)
+                md.SpatialDataOrganization.DirectSpatialReference.PointVectorObjectInformation.UsingSDTS = False
+                md.SpatialDataOrganization.DirectSpatialReference.PointVectorObjectInformation.VPFTopologyLayer = "2"
+                md.SpatialReference.HorizontalCoordSystem.SystemType = HorizontalSystemType.Geographic
+                md.SpatialReference.HorizontalCoordSystem.GeographicSystem.LatitudeResolution = "0.001"
+            End Sub)
+
+        Assert.False(m.SpatialDataOrganization.DirectSpatialReference.PointVectorObjectInformation.UsingSDTS)
+        Assert.Equal("2", m.SpatialDataOrganization.DirectSpatialReference.PointVectorObjectInformation.VPFTopologyLayer)
+        Assert.Equal(HorizontalSystemType.Geographic, m.SpatialReference.HorizontalCoordSystem.SystemType)
+        Assert.Equal("0.001", m.SpatialReference.HorizontalCoordSystem.GeographicSystem.LatitudeResolution)
+    End Sub
+
+    <Fact>
     Public Sub LoadingAMissingFileCreatesAnEmptyRecord()
         Dim filename As String = Path.Combine(mDir, "new.shp.xml")
         Dim m As New MetadataMain

@@ -842,11 +842,14 @@ Namespace FGDCMetadata
 
             With _SpatialDataOrganization.DirectSpatialReference
                 SaveText(sdoXML, "direct", .ReferenceMethod)
+                ' A reference whose kind changed keeps no element of its old kind.
                 If .ReferenceMethod = "Point" Or .ReferenceMethod = "Vector" Then
+                    GetOrCreateNodes(sdoXML, "rastinfo", -1, 0)
                     Dim ptvctXML As XmlNode = GetOrCreateNode(sdoXML, "ptvctinf")
                     Dim terms As List(Of PointVectorTermsDescription) = .PointVectorObjectInformation.TermsList
                     Dim termXML As XmlNode
                     If .PointVectorObjectInformation.UsingSDTS Then
+                        GetOrCreateNodes(ptvctXML, "vpfterm", -1, 0)
                         GetOrCreateNodes(ptvctXML, "sdtsterm", -1, terms.Count)
                         For i As Integer = 0 To terms.Count - 1
                             termXML = GetOrCreateNodes(ptvctXML, "sdtsterm", i, terms.Count)
@@ -854,6 +857,7 @@ Namespace FGDCMetadata
                             SaveText(termXML, "ptvctcnt", terms(i).TermCount)
                         Next
                     Else
+                        GetOrCreateNodes(ptvctXML, "sdtsterm", -1, 0)
                         Dim vpfXML As XmlNode = GetOrCreateNode(ptvctXML, "vpfterm")
                         ' "0" is the unset value the model starts with, not a topology level.
                         If .PointVectorObjectInformation.VPFTopologyLayer <> "0" Then
@@ -867,6 +871,7 @@ Namespace FGDCMetadata
                         Next
                     End If
                 ElseIf .ReferenceMethod = "Raster" Then
+                    GetOrCreateNodes(sdoXML, "ptvctinf", -1, 0)
                     Dim rastXML As XmlNode = GetOrCreateNode(sdoXML, "rastinfo")
                     SaveText(rastXML, "rasttype", .RasterObjectInformation.RasterObjectType)
                     ' The counts start as "0", which stands for unset and is left out.
@@ -1272,6 +1277,10 @@ Namespace FGDCMetadata
                 If .SystemType <> HorizontalSystemType.Unknown Or .GeodeticModel.HorizontalDatumName <> "" Or .GeodeticModel.EllipsoidName <> "" Then
                     Dim horizXML As XmlNode = GetOrCreateNode(sprefXML, "horizsys")
                     Dim tmpXML As XmlNode
+                    ' A system whose kind changed keeps no element of its old kind.
+                    If .SystemType <> HorizontalSystemType.Geographic Then GetOrCreateNodes(horizXML, "geograph", -1, 0)
+                    If .SystemType <> HorizontalSystemType.Planar Then GetOrCreateNodes(horizXML, "planar", -1, 0)
+                    If .SystemType <> HorizontalSystemType.Local Then GetOrCreateNodes(horizXML, "local", -1, 0)
                     Select Case .SystemType
                         Case HorizontalSystemType.Geographic
                             tmpXML = GetOrCreateNode(horizXML, "geograph")
