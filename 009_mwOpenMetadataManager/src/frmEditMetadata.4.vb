@@ -275,6 +275,8 @@ Partial Public Class frmEditMetadata
                 txtbxProcContact.Text = _Metadata.DataQuality.Lineage.ProcessStepList(itmslctrCurrProcessStep.SelectedIndex).ProcessContact.Organization
             ElseIf _Metadata.DataQuality.Lineage.ProcessStepList(itmslctrCurrProcessStep.SelectedIndex).ProcessContact.ContactType = FGDCMetadata.Shared.ContactClasses.ContactType.PersonPrimary Then
                 txtbxProcContact.Text = _Metadata.DataQuality.Lineage.ProcessStepList(itmslctrCurrProcessStep.SelectedIndex).ProcessContact.Person
+            Else
+                txtbxProcContact.Text = ""
             End If
             btnProcContactDetails.Enabled = True
 
@@ -365,6 +367,12 @@ Partial Public Class frmEditMetadata
     Private Sub txtbxCitationAbbreviation_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxCitationAbbreviation.TextChanged
         If itmslctrCurrLineageSource.SelectedIndex <> -1 Then
             _Metadata.DataQuality.Lineage.SourceInformationList(itmslctrCurrLineageSource.SelectedIndex).CitationAbbreviation = txtbxCitationAbbreviation.Text
+            Me.SetChanged(True)
+        End If
+    End Sub
+    Private Sub cmbxSourceCurrentnessReference_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbxSourceCurrentnessReference.TextChanged
+        If itmslctrCurrLineageSource.SelectedIndex <> -1 Then
+            _Metadata.DataQuality.Lineage.SourceInformationList(itmslctrCurrLineageSource.SelectedIndex).SourceTimePeriod.Currentness = cmbxSourceCurrentnessReference.Text
             Me.SetChanged(True)
         End If
     End Sub
@@ -548,16 +556,19 @@ Partial Public Class frmEditMetadata
     Private Sub txtbxProcDescription_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxProcDescription.TextChanged
         If itmslctrCurrProcessStep.SelectedIndex <> -1 Then
             _Metadata.DataQuality.Lineage.ProcessStepList(itmslctrCurrProcessStep.SelectedIndex).ProcessDecription = txtbxProcDescription.Text
+            Me.SetChanged(True)
         End If
     End Sub
     Private Sub cmbxLineageProcessDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbxLineageProcessDate.TextChanged
         If itmslctrCurrProcessStep.SelectedIndex <> -1 Then
             _Metadata.DataQuality.Lineage.ProcessStepList(itmslctrCurrProcessStep.SelectedIndex).ProcessDate = cmbxLineageProcessDate.Text
+            Me.SetChanged(True)
         End If
     End Sub
     Private Sub cmbxLineageProcessTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbxLineageProcessTime.TextChanged
         If itmslctrCurrProcessStep.SelectedIndex <> -1 Then
             _Metadata.DataQuality.Lineage.ProcessStepList(itmslctrCurrProcessStep.SelectedIndex).ProcessTime = cmbxLineageProcessTime.Text
+            Me.SetChanged(True)
         End If
     End Sub
     Private Sub btnProcContactDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProcContactDetails.Click

@@ -116,14 +116,12 @@ Partial Public Class frmEditMetadata
             InitializeIDEnvironment()
             InitializeIDCrossRef()
         End If
-        If pnlAttrAccuracy.Controls.Count > 0 Then
-            InitializeDQAttrAccuracy()
-            InitializeDQConsistency()
-            InitializeDQCompleteness()
-            InitializeDQPosAccuracy()
-            InitializeDQLineage()
-            InitializeDQCloudCover()
-        End If
+        InitializeDQAttrAccuracy()
+        InitializeDQConsistency()
+        InitializeDQCompleteness()
+        InitializeDQPosAccuracy()
+        InitializeDQLineage()
+        InitializeDQCloudCover()
         If pnlIndirectSpatialRef.Controls.Count > 0 Then
             InitializeDOIndirect()
             InitializeDODirect()
