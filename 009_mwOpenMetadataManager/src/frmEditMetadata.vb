@@ -101,8 +101,7 @@ Partial Public Class frmEditMetadata
         txtbxSuppInfo.Text = _Metadata.Identification.SupplementalInfo
         _DisableChange = False
 
-        ' Each group waits for its section's panels to be laid out (issues 9 to 13); the section
-        ' removes its If when its panels exist.
+        ' Each section fills its panels from the record.
         InitializeIDTimePeriod()
         InitializeIDStatus()
         InitializeIDSpatialDomain()
@@ -115,14 +114,12 @@ Partial Public Class frmEditMetadata
         InitializeIDSecurity()
         InitializeIDEnvironment()
         InitializeIDCrossRef()
-        If pnlAttrAccuracy.Controls.Count > 0 Then
-            InitializeDQAttrAccuracy()
-            InitializeDQConsistency()
-            InitializeDQCompleteness()
-            InitializeDQPosAccuracy()
-            InitializeDQLineage()
-            InitializeDQCloudCover()
-        End If
+        InitializeDQAttrAccuracy()
+        InitializeDQConsistency()
+        InitializeDQCompleteness()
+        InitializeDQPosAccuracy()
+        InitializeDQLineage()
+        InitializeDQCloudCover()
         InitializeDOIndirect()
         InitializeDODirect()
         InitializeSRHorizontal()
