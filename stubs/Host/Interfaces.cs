@@ -1,5 +1,5 @@
-// Stand-in for the GIS host's plug-in API (the MapWindow.Interfaces, LegendControl and
-// AxMapWinGIS namespaces): the members the plug-ins call, played by the host window in MainForm.
+// Stand-in for the GIS host's plug-in API (the interfaces, legend and map control namespaces
+// that the parts import): the members the plug-ins call, played by the host window in MainForm.
 using System;
 using System.Collections;
 using System.Collections.Generic;

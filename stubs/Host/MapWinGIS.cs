@@ -1,4 +1,4 @@
-// Stand-in for the GIS host's map component types (the MapWinGIS namespace): shapefiles read
+// Stand-in for the GIS host's map component types (its own namespace): shapefiles read
 // through NetTopologySuite, extents, points and the enumerations the plug-ins use.
 using System.Collections.Generic;
 using System.Linq;
