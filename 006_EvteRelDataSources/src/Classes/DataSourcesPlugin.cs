@@ -156,7 +156,7 @@ namespace EvteRel.DataSources.Classes
         public void LayerSelected(int Handle)
         {
             // The identify window shows the current layer and whether it has a data source file.
-            if (identifyIsOpen()) frmIdentify.fillLabels();
+            if (isOpen(frmIdentify)) frmIdentify.fillLabels();
         }
 
         public void LayersCleared()
@@ -165,7 +165,7 @@ namespace EvteRel.DataSources.Classes
 
         public void ShapesSelected(int Handle, SelectInfo SelectInfo)
         {
-            if (identifyIsOpen())
+            if (isOpen(frmIdentify))
             {
                 // An empty selection has no rows to show; fillLabels resets the grid.
                 if (SelectInfo.NumSelected > 0) frmIdentify.fillDatagridWithSelectedShapes(Handle, SelectInfo);
@@ -197,9 +197,9 @@ namespace EvteRel.DataSources.Classes
         #endregion
 
         #region Methods
-        private bool identifyIsOpen()
+        private static bool isOpen(Form frm)
         {
-            return (frmIdentify != null) && (!frmIdentify.IsDisposed);
+            return (frm != null) && (!frm.IsDisposed);
         }
 
         /// <summary>
@@ -212,7 +212,7 @@ namespace EvteRel.DataSources.Classes
             button.Pressed = !button.Pressed;
             if (button.Pressed)
             {
-                if ((frmWizard == null) || (frmWizard.IsDisposed))
+                if (!isOpen(frmWizard))
                 {
                     frmWizard = new frmManageDataSourcesWizard(_mapWin);
                     frmWizard.lblToolbarButtonName.Text = _btnNameWizard;
@@ -220,7 +220,7 @@ namespace EvteRel.DataSources.Classes
                 }
                 else frmWizard.Activate();
             }
-            else if ((frmWizard != null) && (!frmWizard.IsDisposed)) frmWizard.Close();
+            else if (isOpen(frmWizard)) frmWizard.Close();
         }
 
         /// <summary>
@@ -232,7 +232,7 @@ namespace EvteRel.DataSources.Classes
             button.Pressed = !button.Pressed;
             if (button.Pressed)
             {
-                if (!identifyIsOpen())
+                if (!isOpen(frmIdentify))
                 {
                     frmIdentify = new frmIdentifySelectedShapes(_mapWin);
                     frmIdentify.lblToolbarButtonName.Text = _btnNameIdentify;
@@ -240,7 +240,7 @@ namespace EvteRel.DataSources.Classes
                 }
                 else frmIdentify.Activate();
             }
-            else if (identifyIsOpen()) frmIdentify.Close();
+            else if (isOpen(frmIdentify)) frmIdentify.Close();
         }
         #endregion
     }
