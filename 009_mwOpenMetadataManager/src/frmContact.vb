@@ -183,7 +183,9 @@ Public Class frmContact
 	End Sub
 	Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 		' Writes the working copy back into the same object the caller passed in, so the caller
-		' sees the edits in place. Cancel copies nothing and leaves that object untouched.
+		' sees the edits in place. Cancel copies nothing and leaves that object untouched. An
+		' edited contact of unknown type takes the type the dialog shows for it.
+		If _HasChanged And _Contact.ContactType = FGDCMetadata.Shared.ContactClasses.ContactType.Unknown Then rdobtnPerson_Click(sender, e)
 		Me.CopyContact(_Contact, _RealContact)
 	End Sub
 	Private Sub rdobtnPerson_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdobtnPerson.Click

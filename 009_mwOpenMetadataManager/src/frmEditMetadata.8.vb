@@ -26,7 +26,7 @@ Partial Public Class frmEditMetadata
     End Sub
 
     Private Sub cmbxSingDistDate_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbxSingDistDate.TextChanged
-        If itmslctrCurrDistribution.SelectedIndex <> -1 Then
+        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso rdobtnDistSingDateTime.Checked Then
             ' Precondition: the selected distribution holds at least one time period, since index
             ' 0 is written with no count check.
             _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods(0).CalendarDate = cmbxSingDistDate.Text
@@ -35,14 +35,14 @@ Partial Public Class frmEditMetadata
     End Sub
 
     Private Sub cmbxSingDistTime_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbxSingDistTime.TextChanged
-        If itmslctrCurrDistribution.SelectedIndex <> -1 Then
+        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso rdobtnDistSingDateTime.Checked Then
             _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods(0).TimeOfDay = cmbxSingDistTime.Text
             SetChanged(True)
         End If
     End Sub
 
     Private Sub cmbxStartDistDate_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbxStartDistDate.TextChanged
-        If itmslctrCurrDistribution.SelectedIndex <> -1 Then
+        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso rdobtnDistRangeDateTime.Checked Then
             ' A range keeps its start at index 0 and its stop at index 1 of TimePeriods, so this
             ' writes the same slot as the single date/time fields.
             _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods(0).CalendarDate = cmbxStartDistDate.Text
@@ -51,7 +51,7 @@ Partial Public Class frmEditMetadata
     End Sub
 
     Private Sub cmbxStartDistTime_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbxStartDistTime.TextChanged
-        If itmslctrCurrDistribution.SelectedIndex <> -1 Then
+        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso rdobtnDistRangeDateTime.Checked Then
             _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods(0).TimeOfDay = cmbxStartDistTime.Text
             SetChanged(True)
         End If
@@ -59,15 +59,16 @@ Partial Public Class frmEditMetadata
 
     Private Sub cmbxStopDistDate_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbxStopDistDate.TextChanged
         ' The Count check skips the write when there is no stop entry at index 1, instead of
-        ' failing on the index.
-        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods.Count > 1 Then
+        ' failing on the index. Each box writes only while its type's radio button is checked, so
+        ' the load's blanking of the other types' boxes leaves the dates as they are.
+        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso rdobtnDistRangeDateTime.Checked AndAlso _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods.Count > 1 Then
             _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods(1).CalendarDate = cmbxStopDistDate.Text
             SetChanged(True)
         End If
     End Sub
 
     Private Sub cmbxStopDistTime_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbxStopDistTime.TextChanged
-        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods.Count > 1 Then
+        If itmslctrCurrDistribution.SelectedIndex <> -1 AndAlso rdobtnDistRangeDateTime.Checked AndAlso _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods.Count > 1 Then
             _Metadata.Distributions(itmslctrCurrDistribution.SelectedIndex).AvailableTimePeriod.TimePeriods(1).TimeOfDay = cmbxStopDistTime.Text
             SetChanged(True)
         End If

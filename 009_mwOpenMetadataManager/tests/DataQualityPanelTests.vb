@@ -136,6 +136,17 @@ Public Class DataQualityPanelTests
         editor.txtbxProcDescription.Text = "Named."
         AddItem(editor.itmslctrCurrProducedCitationAbbrev)
         editor.txtbxCurrProducedCitationAbbreviation.Text = "ROADS"
+        ' A new contact's dialog shows Person checked; a person typed there is kept.
+        Dim fill As New Timer With {.Interval = 50}
+        AddHandler fill.Tick, Sub()
+                                  fill.Stop()
+                                  Dim dialog As frmContact = Application.OpenForms.OfType(Of frmContact).Single()
+                                  dialog.txtbxPerson.Text = "Xena Yard"
+                                  dialog.btnOK.PerformClick()
+                              End Sub
+        fill.Start()
+        editor.btnProcContactDetails.PerformClick()
+        Assert.Equal("Xena Yard", editor.txtbxProcContact.Text)
         editor.btnApply.PerformClick()
 
         ' A process step's own boxes mark the record changed too.
@@ -169,6 +180,7 @@ Public Class DataQualityPanelTests
             Assert.Equal("Named.", .ProcessDecription)
             Assert.Equal("0900", .ProcessTime)
             Assert.Equal({"ROADS"}, .ProducedCitationAbbreviations)
+            Assert.Equal("Xena Yard", .ProcessContact.Person)
         End With
     End Sub
 

@@ -84,11 +84,20 @@ Public Class DistributionPanelTests
         Assert.False(editor.btnApply.Enabled)
 
         editor.txtbxOrderTurnaround.Text = "Same day"
+        ' Stepping between a distribution with a single date and one with a range keeps both.
+        ClickRadio(editor.rdobtnDistRangeDateTime)
+        editor.cmbxStartDistDate.Text = "20090101"
+        editor.cmbxStopDistDate.Text = "20091231"
+        SelectItem(editor.itmslctrCurrDistribution, 0)
+        SelectItem(editor.itmslctrCurrDistribution, 1)
+        SelectItem(editor.itmslctrCurrDistribution, 0)
         editor.btnApply.PerformClick()
 
         Dim saved As New MetadataMain
         saved.Load(file)
         Assert.Equal("Same day", saved.Distributions(1).StandardOrderProcess(0).Turnaround)
+        Assert.Equal("20080401", saved.Distributions(0).AvailableTimePeriod.TimePeriods.Single().CalendarDate)
+        Assert.Equal({"20090101", "20091231"}, saved.Distributions(1).AvailableTimePeriod.TimePeriods.Select(Function(p) p.CalendarDate))
         Assert.Equal(2, saved.Distributions(1).StandardOrderProcess(0).DigitalOrders.Count)
     End Sub
 

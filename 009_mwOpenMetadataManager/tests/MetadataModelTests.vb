@@ -442,6 +442,36 @@ Public Class MetadataModelTests
     End Sub
 
     <Fact>
+    Public Sub AListItemIsSavedWithNothingOfTheItemThatStoodInItsPlace()
+        Dim m As MetadataMain = RoundTrip(
+            Sub(md)
+                md.DataQuality.Lineage.ProcessStepList.RemoveAt(0)
+                md.EntityAndAttribute.DetailedDescriptions(0).Attributes.RemoveAt(0)
+                With md.EntityAndAttribute.DetailedDescriptions(0).Attributes(0).DomainList(0)
+                    .DomainType = EntityAndAttributeClasses.AttributeDomainType.Unrepresentable
+                    .UnrepresentableDomain = "Any count"
+                End With
+                md.Distributions(1).StandardOrderProcess(0).DigitalOrders.RemoveAt(0)
+            End Sub)
+
+        Dim procStep = m.DataQuality.Lineage.ProcessStepList.Single()
+        Assert.Equal("", procStep.ProcessTime)
+        Assert.Equal("", procStep.ProcessContact.Person)
+        Dim lanes = m.EntityAndAttribute.DetailedDescriptions(0).Attributes.Single()
+        Assert.Equal("LANES", lanes.Label)
+        Assert.Equal(EntityAndAttributeClasses.AttributeDomainType.Unrepresentable, lanes.DomainList.Single().DomainType)
+        Assert.Equal("", lanes.MeasurementFrequency)
+        Assert.Equal(0, lanes.DateList.Count)
+        Dim dxf = m.Distributions(1).StandardOrderProcess(0).DigitalOrders.Single()
+        Assert.Equal(DistributionClasses.FormatVersionType.VersionDate, dxf.TransferInformation.FormatVersionType)
+        Assert.Equal("", dxf.TransferInformation.FileTransferSize)
+        Assert.Equal(DistributionClasses.ComputerContactType.DialupInstructions, dxf.TransferOptions.Single().OnlineTransfer.Single().ComputerContacts.Single().ContactType)
+        Dim doc As New XmlDocument
+        doc.Load(Path.Combine(mDir, "saved.xml"))
+        Assert.Empty(doc.SelectNodes("//attr/attrdomv/*[name() != 'udom'] | //digform/digtinfo/formvern | //networka | //offoptn"))
+    End Sub
+
+    <Fact>
     Public Sub LoadingAMissingFileCreatesAnEmptyRecord()
         Dim filename As String = Path.Combine(mDir, "new.shp.xml")
         Dim m As New MetadataMain

@@ -20,6 +20,12 @@ Namespace FGDCMetadata
         ''' </summary>
         Private _XML As XmlDocument
 
+        ''' <summary>
+        ''' Elements inside the list items that the current save reuses and has not yet reached. Save
+        ''' removes those left, so a list item keeps nothing of the item that stood in its place.
+        ''' </summary>
+        Private _Stale As New HashSet(Of XmlNode)
+
 #Region "*** Metadata Document ***"
 
         ''' <summary>
@@ -87,7 +93,8 @@ Namespace FGDCMetadata
 
         ''' <summary>
         ''' Writes the sections into the document and saves it. Elements the model does not hold stay
-        ''' as they were read; a new record gets its sections in the standard's order.
+        ''' as they were read, except inside list items, which hold only what the model holds for
+        ''' them; a new record gets its sections in the standard's order.
         ''' </summary>
         Public Sub Save(ByVal Filename As String)
             Dim root As XmlNode = _XML.DocumentElement
@@ -100,6 +107,10 @@ Namespace FGDCMetadata
             SaveEntityAttribute(root)
             SaveDistribution(root)
             SaveMetadataRef(root)
+            For Each node As XmlNode In _Stale
+                If node.ParentNode IsNot Nothing Then node.ParentNode.RemoveChild(node)
+            Next
+            _Stale.Clear()
 
             _XML.Save(Filename)
         End Sub
@@ -169,13 +180,15 @@ Namespace FGDCMetadata
             If node Is Nothing Then
                 node = parent.AppendChild(parent.OwnerDocument.CreateElement(name))
             End If
+            _Stale.Remove(node)
             Return node
         End Function
 
         ''' <summary>
         ''' Makes parent hold exactly count children named name: the last ones are removed, or new
         ''' ones are added after the last existing one (appended when there is none). Returns the
-        ''' child at index, or Nothing for index -1.
+        ''' child at index, or Nothing for index -1. Index -1 also marks everything inside the
+        ''' children as stale until the save reaches it again.
         ''' </summary>
         Public Function GetOrCreateNodes(ByRef parent As XmlNode, ByVal name As String, ByVal index As Integer, ByVal count As Integer) As XmlNode
             Dim nodes As XmlNodeList = parent.SelectNodes(name)
@@ -190,8 +203,15 @@ Namespace FGDCMetadata
                     parent.InsertAfter(node, parent.SelectNodes(name)(i - 1))
                 End If
             Next
-            If index = -1 Then Return Nothing
-            Return parent.SelectNodes(name)(index)
+            If index >= 0 Then
+                _Stale.Remove(parent.SelectNodes(name)(index))
+                Return parent.SelectNodes(name)(index)
+            End If
+            For Each node As XmlNode In parent.SelectNodes(name)
+                _Stale.Remove(node)
+                _Stale.UnionWith(node.SelectNodes(".//*").Cast(Of XmlNode))
+            Next
+            Return Nothing
         End Function
 
         ''' <summary>
