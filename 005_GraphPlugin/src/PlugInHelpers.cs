@@ -53,7 +53,7 @@ namespace GraphPlugin
       var myLayers = new List<Layer>();
       for (int i = 0; i < layers.NumLayers; i++)
       {
-        myLayers.Add(layers[i]);
+        myLayers.Add(layers[layers.GetHandle(i)]);
       }
       return myLayers;
     }

@@ -50,6 +50,7 @@ namespace GraphPlugin
         {
             GraphPane pane = zgcGraph.GraphPane;
             pane.CurveList.Clear();
+            pane.XAxis.Scale.TextLabels = null;
             pane.Title.Text = cboLayers.Text;
             pane.XAxis.Title.Text = cboName.Text;
             pane.YAxis.Title.Text = cboValue.Text;

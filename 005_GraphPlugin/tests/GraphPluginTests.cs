@@ -52,6 +52,8 @@ namespace GraphPlugin.Tests
         [Fact]
         public void ListsTheVisibleLayersWithTheCurrentOneSelectedAndFollowsTheLegend()
         {
+            // Once a layer is removed, positions and handles no longer agree.
+            _host.Layers.Remove(AddLayer("gone", new[] { "x", "1" }).Handle);
             AddLayer("a", new[] { "x", "1" });
             Layer b = AddLayer("b", new[] { "x", "1" });
             Layer c = AddLayer("c", new[] { "x", "1" });
@@ -70,6 +72,7 @@ namespace GraphPlugin.Tests
         [Fact]
         public void PickedFieldsDrawOneBarPerShapeInShapeOrder()
         {
+            AddLayer("roads", new[] { "main", "1" });
             AddLayer("towns", new[] { "north", "12.5" }, new[] { "middle", "none" }, new[] { "south", "3" });
             frmGraph frm = OpenGraphTool();
             ((ComboBox)frm.Controls.Find("cboName", true)[0]).SelectedItem = "NAME";
@@ -79,6 +82,11 @@ namespace GraphPlugin.Tests
             IPointList bars = pane.CurveList.Single().Points;
             Assert.Equal(new[] { 12.5, 0, 3 }, Enumerable.Range(0, bars.Count).Select(i => bars[i].Y));
             Assert.Equal(new[] { "north", "middle", "south" }, pane.XAxis.Scale.TextLabels);
+
+            // Another layer's graph has no bars until its fields are picked, and no names either.
+            frm.cboLayers.SelectedIndex = 0;
+            Assert.Empty(pane.CurveList);
+            Assert.Null(pane.XAxis.Scale.TextLabels);
         }
     }
 }

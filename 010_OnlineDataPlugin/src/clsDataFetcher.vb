@@ -85,6 +85,8 @@ Public Class clsDataFetcher
                 If Wms.weight > Best.weight Then Best = Wms
             Next
             m_Item.CatalogItem.ServerURL = Best.wms_url
+            m_Item.CatalogItem.ScaleHintMin = Best.zi_scale
+            m_Item.CatalogItem.ScaleHintMax = Best.zo_scale
 
             m_Status = "Downloading"
             Dim Request As String = Best.wms_url & "VERSION=1.1.1&REQUEST=GetMap&STYLES=&FORMAT=image/png&SRS=EPSG:" & EPSG & _

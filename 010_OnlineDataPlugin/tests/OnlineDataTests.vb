@@ -19,7 +19,7 @@ Public Class OnlineDataTests
     Public Sub New()
         File.WriteAllLines(mCatalog, {
             String.Join(vbTab, "10", "0", "0", "-125", "24", "-66", "50", "conus", "Tan"),
-            String.Join(vbTab, "50", "0", "0", "-110", "35", "-100", "45", "west", "SteelBlue"),
+            String.Join(vbTab, "50", "1414", "100", "-110", "35", "-100", "45", "west", "SteelBlue"),
             String.Join(vbTab, "99", "0", "0", "0", "0", "10", "10", "elsewhere", "Red")})
         mHost.AddPlugin(mPlugin)
     End Sub
@@ -93,6 +93,13 @@ Public Class OnlineDataTests
         Assert.Equal(Box.yMax, World(5) - World(3) / 2, 6)
         Assert.Equal(Box.xMax, Box.xMin + World(0) * Image.Width, 6)
         Assert.Equal(Box.yMin, Box.yMax + World(3) * Image.Height, 6)
+
+        ' The product's zoom-out scale, 1414 m across a pixel's diagonal, sizes the layer's visible
+        ' extents on the longlat map: 1000 m a pixel, at 111195 m a degree.
+        Assert.True(Lyr.UseDynamicVisibility)
+        Dim Visible As MapWinGIS.Extents = Lyr.DynamicVisibilityExtents
+        Assert.Equal(Map.Width * 1000 / 111195, Visible.xMax - Visible.xMin, 6)
+        Assert.Equal((Box.xMin + Box.xMax) / 2, (Visible.xMin + Visible.xMax) / 2, 6)
 
         Assert.True(WaitFor(Function() StatusLine(0) = "Online Data 1: (OptimalView, OGCWMS). Status: All data loaded  100%"), StatusLine(0))
     End Sub

@@ -96,6 +96,8 @@ namespace Host
         {
             Application.EnableVisualStyles();
             var form = new MainForm();
+            // As the real host does, an error that escapes a plug-in or a menu is shown and the program carries on.
+            Application.ThreadException += (s, e) => form.ShowErrorDialog(e.Exception);
             form.LoadPlugins(AppDomain.CurrentDomain.BaseDirectory);
             form.Shown += (s, e) =>
             {
