@@ -204,8 +204,9 @@ Namespace FGDCMetadata
                 End If
             Next
             If index >= 0 Then
-                _Stale.Remove(parent.SelectNodes(name)(index))
-                Return parent.SelectNodes(name)(index)
+                Dim child As XmlNode = parent.SelectNodes(name)(index)
+                _Stale.Remove(child)
+                Return child
             End If
             For Each node As XmlNode In parent.SelectNodes(name)
                 _Stale.Remove(node)
