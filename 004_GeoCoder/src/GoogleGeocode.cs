@@ -6,6 +6,7 @@ namespace GeoCoder{
 	using System.Net;
 	using System.Xml;
 	using System.IO;
+	using System.Globalization;
 
 	internal class GoogleGeoCode
 	{
@@ -45,7 +46,7 @@ namespace GeoCoder{
 			
 				string GServiceUri = Properties.Settings.Default.GServiceUri;
 
-				GServiceUri +=m_address + "&output=xml&key=" + m_APIkey;
+				GServiceUri +=Uri.EscapeDataString(m_address ?? "") + "&output=xml&key=" + m_APIkey;
 				 XmlDocument xmlDoc = contactGoogle(GServiceUri); 
 				 // A failed request or parse yields one entry with accuracy -1, never an empty
 				 // array.
@@ -134,9 +135,9 @@ namespace GeoCoder{
 					// The coordinates text is longitude first, then latitude, then a third value
 					// that is not read: "-122.08,37.42,0" gives longitude -122.08 and latitude
 					// 37.42.
-					local.longitude=Convert.ToDouble(temp.Substring(0,temp.IndexOf(",")));
+					local.longitude=Convert.ToDouble(temp.Substring(0,temp.IndexOf(",")), CultureInfo.InvariantCulture);
 					temp = temp.Substring(temp.IndexOf(",")+1);
-					local.latitude=Convert.ToDouble(temp.Substring(0,temp.IndexOf(",")));
+					local.latitude=Convert.ToDouble(temp.Substring(0,temp.IndexOf(",")), CultureInfo.InvariantCulture);
         			break;
 				default:
 					if(myNode.HasChildNodes)
@@ -167,7 +168,7 @@ namespace GeoCoder{
 				// Obtain a 'Stream' object associated with the response object.
 				Stream ReceiveStream = httpWResp.GetResponseStream();
 
-				Encoding encode = System.Text.Encoding.UTF7;
+				Encoding encode = System.Text.Encoding.UTF8;
 				StreamReader readStream = new StreamReader( ReceiveStream, encode );
 
 				// define a place to put the Xml document

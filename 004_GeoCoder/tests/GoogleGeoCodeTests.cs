@@ -1,9 +1,11 @@
 namespace GeoCoder.Tests{
 
 	using System;
+	using System.Globalization;
 	using System.IO;
 	using System.Net;
 	using System.Net.Sockets;
+	using System.Threading;
 	using Xunit;
 
 	// Each test runs against the geocoding stand-in, started here on a free port with its own gazetteer.
@@ -17,7 +19,8 @@ namespace GeoCoder.Tests{
 			File.WriteAllLines(gazetteer, new string[] {
 				"6\tGB\tEngland\tOxfordshire\tOxford\tHigh Street\tOX1 4AP\t-1.2544,51.7527,0",
 				"5\tGB\tEngland\tKent\tSevenoaks\tHigh Street\tTN13 1HX\t0.1903,51.2716,0",
-				"8\tUS\tCA\tSanta Clara\tMountain View\tCastro Street\t94041\t-122.0781,37.3894,0" });
+				"8\tUS\tCA\tSanta Clara\tMountain View\tCastro Street\t94041\t-122.0781,37.3894,0",
+				"7\tCH\tZürich\tZürich\tZürich\tBahnhofstrasse\t8001\t8.5390,47.3717,0" });
 			TcpListener probe = new TcpListener(IPAddress.Loopback, 0);
 			probe.Start();
 			int port = ((IPEndPoint)probe.LocalEndpoint).Port;
@@ -55,6 +58,23 @@ namespace GeoCoder.Tests{
 		{
 			return new object[] { local.accuracy, local.country, local.adminArea, local.subAdminArea, local.localName,
 				local.thoroughFare, local.postalCode, local.latitude, local.longitude };
+		}
+
+		[Fact]
+		public void AmpersandUmlautAndDecimalCommaLeaveAddressAndReplyWhole()
+		{
+			CultureInfo culture = Thread.CurrentThread.CurrentCulture;
+			Thread.CurrentThread.CurrentCulture = new CultureInfo("de-DE");
+			try
+			{
+				Assert.Equal("Oxford", Assert.Single(geocode("High Street & Oxford")).localName);
+				Assert.Equal(new object[] { 7, "CH", "Zürich", "Zürich", "Zürich", "Bahnhofstrasse", "8001", 47.3717, 8.539 },
+					fields(Assert.Single(geocode("Bahnhofstrasse Zürich"))));
+			}
+			finally
+			{
+				Thread.CurrentThread.CurrentCulture = culture;
+			}
 		}
 
 		[Fact]

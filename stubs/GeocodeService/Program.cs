@@ -40,7 +40,7 @@ namespace GeocodeService{
 					HttpListenerContext context;
 					try { context = listener.GetContext(); }
 					catch { return; }
-					byte[] reply = Encoding.ASCII.GetBytes(answer(context.Request.QueryString["q"], lines));
+					byte[] reply = Encoding.UTF8.GetBytes(answer(context.Request.QueryString["q"], lines));
 					context.Response.ContentType = "text/xml";
 					context.Response.OutputStream.Write(reply, 0, reply.Length);
 					context.Response.Close();
@@ -80,7 +80,7 @@ namespace GeocodeService{
 
 		static string[] words(string text)
 		{
-			return text.ToLowerInvariant().Split(new char[] { ' ', ',', '.', ';', '\t' }, StringSplitOptions.RemoveEmptyEntries);
+			return text.ToLowerInvariant().Split(new char[] { ' ', ',', '.', ';', '&', '\t' }, StringSplitOptions.RemoveEmptyEntries);
 		}
 	}
 }
