@@ -493,7 +493,8 @@ namespace EvteRel.DataSources.Forms
             }
             catch(Exception E)
             {
-                throw E;
+                Console.Error.WriteLine(E.Message);
+                return false;
             }
         }
 
