@@ -29,6 +29,7 @@ namespace EvteRel.DrillDown.Tests
 
         public void Dispose()
         {
+            foreach (frmDrillDown form in Application.OpenForms.OfType<frmDrillDown>().ToList()) form.Close();
             _host.Close();
             Directory.Delete(_dir, true);
         }
@@ -72,6 +73,20 @@ namespace EvteRel.DrillDown.Tests
             ClickAt(5, 5);
             Assert.Equal(new[] { "NAME: North", "CODE: 1" }, Rows(root.Nodes["parcels"]));
             Assert.Equal(new[] { "ZONE: A", "CODE: 1" }, Rows(root.Nodes["zones"]));
+        }
+
+        [Fact]
+        public void CollapsingAndExpandingTheRootLeavesTheLayersAlone()
+        {
+            _host.Layers.Remove(_host.Layers.GetHandle(0));
+            _host.ItemClicked(DrillDownPlugin._btnNameLoadData);
+            TreeNode root = Application.OpenForms.OfType<frmDrillDown>().Single().tvIdentify.Nodes[0];
+
+            root.Collapse();
+            root.Expand();
+            ClickAt(5, 5);
+            Assert.Equal(new[] { "ZONE: A", "CODE: 1" }, Rows(root.Nodes["zones"]));
+            Assert.True(root.Nodes["zones"].IsExpanded);
         }
 
         [Fact]

@@ -50,12 +50,14 @@ namespace EvteRel.DrillDown.Forms
         {
             // Layer nodes carry their layer handle in Tag. The expand state is stored on the layer
             // so it survives each rebuild of the tree.
+            if (e.Node.Tag == null) return;
             int layerHandle = Convert.ToInt32(e.Node.Tag);
             _mapWin.Layers[layerHandle].Tag = "COLLAPSE";
         }
 
         private void tvIdentify_AfterExpand(object sender, TreeViewEventArgs e)
         {
+            if (e.Node.Tag == null) return;
             int layerHandle = Convert.ToInt32(e.Node.Tag);
             _mapWin.Layers[layerHandle].Tag = "EXPAND";
         }
