@@ -139,9 +139,9 @@ Public Class clsGPXbase
                     Case TypeCode.String
                         lPropInfo.SetValue(aObject, CStr(aValue), Nothing)
                     Case TypeCode.Double
-                        ' Conversion uses the VB rules for strings. For example, attribute
+                        ' GPX numbers have a dot whatever the culture. For example, attribute
                         ' minlat="42.5" becomes 42.5 as a Double.
-                        lPropInfo.SetValue(aObject, CDbl(aValue), Nothing)
+                        lPropInfo.SetValue(aObject, Convert.ToDouble(aValue, Globalization.CultureInfo.InvariantCulture), Nothing)
                     Case TypeCode.DateTime
                         lPropInfo.SetValue(aObject, CDate(aValue), Nothing)
                     Case TypeCode.Int32
@@ -163,9 +163,9 @@ Public Class clsGPXbase
                     Case TypeCode.Boolean
                         lPropInfo.SetValue(aObject, CBool(aValue), Nothing)
                     Case TypeCode.Single
-                        lPropInfo.SetValue(aObject, CSng(aValue), Nothing)
+                        lPropInfo.SetValue(aObject, Convert.ToSingle(aValue, Globalization.CultureInfo.InvariantCulture), Nothing)
                     Case TypeCode.Decimal
-                        lPropInfo.SetValue(aObject, CDec(aValue), Nothing)
+                        lPropInfo.SetValue(aObject, Convert.ToDecimal(aValue, Globalization.CultureInfo.InvariantCulture), Nothing)
                     Case TypeCode.UInt64
                         lPropInfo.SetValue(aObject, CULng(aValue), Nothing)
                     Case Else
@@ -182,7 +182,7 @@ Public Class clsGPXbase
                     Case TypeCode.String
                         lFieldInfo.SetValue(aObject, CStr(aValue))
                     Case TypeCode.Double
-                        lFieldInfo.SetValue(aObject, CDbl(aValue))
+                        lFieldInfo.SetValue(aObject, Convert.ToDouble(aValue, Globalization.CultureInfo.InvariantCulture))
                     Case TypeCode.DateTime
                         lFieldInfo.SetValue(aObject, CDate(aValue))
                     Case TypeCode.Int32
@@ -204,9 +204,9 @@ Public Class clsGPXbase
                     Case TypeCode.Boolean
                         lFieldInfo.SetValue(aObject, CBool(aValue))
                     Case TypeCode.Single
-                        lFieldInfo.SetValue(aObject, CSng(aValue))
+                        lFieldInfo.SetValue(aObject, Convert.ToSingle(aValue, Globalization.CultureInfo.InvariantCulture))
                     Case TypeCode.Decimal
-                        lFieldInfo.SetValue(aObject, CDec(aValue))
+                        lFieldInfo.SetValue(aObject, Convert.ToDecimal(aValue, Globalization.CultureInfo.InvariantCulture))
                     Case TypeCode.UInt64
                         lFieldInfo.SetValue(aObject, CULng(aValue))
                     Case Else

@@ -59,6 +59,23 @@ Public Class GpxReadingTests
     End Sub
 
     <Fact>
+    Public Sub NumbersKeepTheirDotUnderADecimalCommaCulture()
+        Dim lCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim lPoint As New clsGPXwaypoint(FirstNode(
+                "<wpt lat=""45.815"" lon=""15.9819""><ele>122.5</ele><time>2008-03-13T19:05:57Z</time>" &
+                "<groundspeak:cache id=""1""><groundspeak:difficulty>1.5</groundspeak:difficulty></groundspeak:cache></wpt>"))
+
+            Assert.Equal({45.815, 15.9819, 122.5}, {lPoint.lat, lPoint.lon, lPoint.ele})
+            Assert.Equal(1.5!, lPoint.cache.difficulty)
+            Assert.Equal(New DateTime(2008, 3, 13, 19, 5, 57, DateTimeKind.Utc), lPoint.time.ToUniversalTime())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lCulture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WaypointReadsGeocacheWithLogs()
         Dim lPoint As New clsGPXwaypoint(FirstNode(
             "<wpt lat=""45.815"" lon=""15.9819""><name>GC1XYZ</name>" &
