@@ -48,6 +48,22 @@ Public Class MetadataModelTests
     End Sub
 
     <Fact>
+    Public Sub DecimalsKeepTheirValueUnderADecimalCommaCulture()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Try
+            Dim m As New MetadataMain
+            m.Load(mSample)
+            m.Save(Path.Combine(mDir, "saved.xml"))
+
+            Assert.Equal(0, m.Errors.Count)
+            Assert.Equal(Canonical(mSample), Canonical(Path.Combine(mDir, "saved.xml")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub IdentificationRoundTrips()
         Dim m As MetadataMain = RoundTrip(
             Sub(md)

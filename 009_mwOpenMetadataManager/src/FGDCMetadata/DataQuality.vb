@@ -88,7 +88,7 @@ Public Class DataQuality
                     ' In Visual Basic, Nothing compares equal to "", so both Nothing and "" clear
                     ' the value without adding an error.
                     If Value <> "" Then
-                        Dim Temp As Double = Double.Parse(Value)
+                        Dim Temp As Double = Double.Parse(Value, Globalization.CultureInfo.InvariantCulture)
                         ' Both bounds are inclusive: "0", "100" and "37.5" are stored; "100.1" and
                         ' "-1" are rejected.
                         If Temp >= 0 And Temp <= 100 Then

@@ -205,9 +205,8 @@ Public Class TransferInformation
                 If Value <> "" Then
                     ' The parse only checks that the text is numeric. The original text is stored
                     ' unchanged, so "-3" and "1e3" are accepted, while "12 MB" is rejected.
-                    ' Parsing uses the current culture, so a decimal comma or point is accepted
-                    ' depending on the machine settings.
-                    Dim Temp As Double = Double.Parse(Value)
+                    ' The number is read with a decimal point, as the file stores it.
+                    Dim Temp As Double = Double.Parse(Value, Globalization.CultureInfo.InvariantCulture)
                     _FileTransferSize = Value
                 Else
                     _FileTransferSize = ""

@@ -214,11 +214,11 @@ Namespace FGDCMetadata.SpatialReferenceClasses
                 ' caught, and the value is cleared with an error.
                 Try
                     If value <> "" Then
-                        ' Double.Parse uses the current culture, so whether "0.5" or "0,5" parses
-                        ' depends on the machine. On this framework, a value too large for a
-                        ' Double throws OverflowException and ends in the Catch. A string the
-                        ' culture reads as NaN parses but fails the test below.
-                        Dim t As Double = Double.Parse(value)
+                        ' The number is read with a decimal point, as the file stores it, so "0,5"
+                        ' is rejected on every machine. On this framework, a value too large for a
+                        ' Double throws OverflowException and ends in the Catch. "NaN" parses but
+                        ' fails the test below.
+                        Dim t As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                         ' Strictly greater, so 0.0 is rejected as a resolution.
                         If t > 0.0# Then
                             _AbscissaResolution = value
@@ -244,7 +244,7 @@ Namespace FGDCMetadata.SpatialReferenceClasses
                 ' kept as typed, and anything else is cleared and reported.
                 Try
                     If value <> "" Then
-                        Dim t As Double = Double.Parse(value)
+                        Dim t As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                         If t > 0.0# Then
                             _OrdinateResolution = value
                         Else
@@ -296,7 +296,7 @@ Namespace FGDCMetadata.SpatialReferenceClasses
                 ' Same numeric rule as AbscissaResolution; the message names Distance Resolution.
                 Try
                     If value <> "" Then
-                        Dim t As Double = Double.Parse(value)
+                        Dim t As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                         If t > 0.0# Then
                             _DistanceResolution = value
                         Else
@@ -320,7 +320,7 @@ Namespace FGDCMetadata.SpatialReferenceClasses
                 ' Same numeric rule as AbscissaResolution; the message names Bearing Resolution.
                 Try
                     If value <> "" Then
-                        Dim t As Double = Double.Parse(value)
+                        Dim t As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                         If t > 0.0# Then
                             _BearingResolution = value
                         Else

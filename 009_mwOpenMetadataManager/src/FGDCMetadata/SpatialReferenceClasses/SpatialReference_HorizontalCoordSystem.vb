@@ -160,13 +160,13 @@ Public Class GeodeticModel
             Return _SemiMajorAxis
         End Get
         Set(ByVal value As String)
-            ' Double.Parse reads with the current culture, so the decimal separator follows the
-            ' user's locale. The text is stored as entered, so "6378137" stays "6378137". Zero or
+            ' The number is read with a decimal point, as the file stores it, whatever the user's
+            ' locale. The text is stored as entered, so "6378137" stays "6378137". Zero or
             ' negative values clear the field and log an error, and so does text that cannot be
             ' parsed, through the Catch. Empty input clears the field without an error.
             Try
                 If value <> "" Then
-                    Dim Axis As Double = Double.Parse(value)
+                    Dim Axis As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                     If Axis > 0 Then
                         _SemiMajorAxis = value
                     Else
@@ -195,7 +195,7 @@ Public Class GeodeticModel
             ' clear the field and log an error.
             Try
                 If value <> "" Then
-                    Dim Ratio As Double = Double.Parse(value)
+                    Dim Ratio As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                     If Ratio > 0 Then
                         _DenominatorFlatteningRatio = value
                     Else
@@ -266,7 +266,7 @@ Public Class GeographicSystem
             ' without an error.
             Try
                 If value <> "" Then
-                    Dim Lat As Double = Double.Parse(value)
+                    Dim Lat As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                     If Lat > 0 Then
                         _LatitudeResolution = value
                     Else
@@ -294,7 +294,7 @@ Public Class GeographicSystem
             ' Same rules as LatitudeResolution.
             Try
                 If value <> "" Then
-                    Dim [Long] As Double = Double.Parse(value)
+                    Dim [Long] As Double = Double.Parse(value, Globalization.CultureInfo.InvariantCulture)
                     If [Long] > 0 Then
                         _LongitudeResolution = value
                     Else
