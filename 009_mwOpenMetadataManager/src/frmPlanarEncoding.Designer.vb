@@ -879,10 +879,10 @@ Partial Class frmPlanarEncoding
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtbxSPCSLambertLatPO.Location = New System.Drawing.Point(162, 107)
         Me.txtbxSPCSLambertLatPO.Name = "txtbxSPCSLambertLatPO"
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
+        Me.InitializeStereographicToStatePlaneLayout()
+        Me.InitializeMillerToSpaceObliqueLayout()
+        Me.InitializeAlbersToAlaskaStereographicLayout()
+        Me.InitializeLocalPlanarAndOtherGridLayout()
 
     End Sub
 

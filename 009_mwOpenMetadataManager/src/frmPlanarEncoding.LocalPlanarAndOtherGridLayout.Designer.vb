@@ -3,7 +3,7 @@ Partial Class frmPlanarEncoding
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.
     'Do not modify it using the code editor.
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeLocalPlanarAndOtherGridLayout()
         Me.grpbxAlbersConicalEqualArea.Controls.Add(Me.lblAlbersConLongCM)
         Me.grpbxAlbersConicalEqualArea.Controls.Add(Me.txtbxAlbersConFalseNorthing)
         Me.grpbxAlbersConicalEqualArea.Controls.Add(Me.txtbxAlbersConStandardParallel1)

@@ -5,7 +5,7 @@ Partial Class frmPlanarEncoding
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeMillerToSpaceObliqueLayout()
         Me.txtbxStereoFalseEasting.Location = New System.Drawing.Point(172, 71)
         Me.txtbxStereoFalseEasting.Name = "txtbxStereoFalseEasting"
         Me.txtbxStereoFalseEasting.Size = New System.Drawing.Size(424, 20)
