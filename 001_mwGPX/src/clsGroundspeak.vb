@@ -3,6 +3,7 @@ Option Explicit On
 
 Imports System.Collections.Generic
 Imports System.Xml
+Imports System.Security
 
 Public Class clsGroundspeakLog
 ' <groundspeak:log id="27182547">
@@ -45,7 +46,8 @@ Public Class clsGroundspeakLog
             "<groundspeak:date>" & logdate & "</groundspeak:date>" & vbLf & _
             "<groundspeak:type>" & logtype & "</groundspeak:type>" & vbLf & _
             "<groundspeak:finder id=""" & logfinderid & """>" & logfinder & "</groundspeak:finder>" & vbLf & _
-            "<groundspeak:text>" & logtext & "</groundspeak:text>" & vbLf
+            "<groundspeak:text>" & logtext & "</groundspeak:text>" & vbLf & _
+            "</groundspeak:log>" & vbLf
     End Function
 
 End Class
@@ -123,11 +125,12 @@ Public Class clsGroundspeakCache
             "<container>" & container & "</container>" & vbLf & _
             "<difficulty>" & difficulty & "</difficulty>" & vbLf & _
             "<terrain>" & terrain & "</terrain>" & vbLf & _
-            "<short_description>" & short_description & "</short_description>" & vbLf & _
-            "<long_description>" & long_description & "</long_description>" & vbLf & _
-            "<encoded_hints>" & encoded_hints & "</encoded_hints>" & vbLf & _
+            "<short_description>" & SecurityElement.Escape(short_description) & "</short_description>" & vbLf & _
+            "<long_description>" & SecurityElement.Escape(long_description) & "</long_description>" & vbLf & _
+            "<encoded_hints>" & SecurityElement.Escape(encoded_hints) & "</encoded_hints>" & vbLf & _
             "<logs>" & String.Concat(logs) & "</logs>" & vbLf & _
-            "<travelbugs>" & travelbugs & "</travelbugs>" & vbLf
+            "<travelbugs>" & travelbugs & "</travelbugs>" & vbLf & _
+            "</groundspeak:cache>" & vbLf
     End Function
 
 End Class

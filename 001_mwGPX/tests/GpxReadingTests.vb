@@ -81,7 +81,8 @@ Public Class GpxReadingTests
             "<wpt lat=""45.815"" lon=""15.9819""><name>GC1XYZ</name>" &
             "<groundspeak:cache id=""1874600"" available=""True"" archived=""False"">" &
             "<groundspeak:name>Old Town Well</groundspeak:name><groundspeak:type>Traditional Cache</groundspeak:type>" &
-            "<groundspeak:difficulty>1.5</groundspeak:difficulty><groundspeak:logs>" &
+            "<groundspeak:difficulty>1.5</groundspeak:difficulty>" &
+            "<groundspeak:long_description html=""True"">&lt;b&gt;Well&lt;/b&gt; &amp; pump</groundspeak:long_description><groundspeak:logs>" &
             "<groundspeak:log id=""101""><groundspeak:type>Found it</groundspeak:type>" &
             "<groundspeak:finder id=""360547"">ivo</groundspeak:finder></groundspeak:log>" &
             "<groundspeak:log id=""102""><groundspeak:type>Didn't find it</groundspeak:type>" &
@@ -98,6 +99,11 @@ Public Class GpxReadingTests
         Assert.Equal("Didn't find it", lCache.logs(1).logtype)
         Assert.Equal("mara", lCache.logs(1).logfinder)
         Assert.Equal("360548", lCache.logs(1).logfinderid)
+
+        ' Written out and read back, the cache keeps both logs and its description's markup as text.
+        Dim lWritten As New clsGroundspeakCache(FirstNode(lCache.ToString()))
+        Assert.Equal({"101", "102"}, lWritten.logs.Select(Function(l) l.logid))
+        Assert.Equal("<b>Well</b> & pump", lWritten.long_description)
     End Sub
 
 End Class
