@@ -55,8 +55,8 @@ Module Globals
     Public Function getLayerIndexByPath(ByVal currPath As String) As Integer
 
         For i As Integer = 0 To g_MapWin.Layers.NumLayers - 1
-            If g_MapWin.Layers(i).FileName = currPath Then
-                Return i
+            If g_MapWin.Layers(g_MapWin.Layers.GetHandle(i)).FileName = currPath Then
+                Return g_MapWin.Layers.GetHandle(i)
             End If
         Next
         Return -1
