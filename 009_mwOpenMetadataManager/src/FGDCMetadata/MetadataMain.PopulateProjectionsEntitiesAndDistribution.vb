@@ -194,6 +194,7 @@ Namespace FGDCMetadata
                 ' list. Any element added here must add to both, or the two lists fall out of
                 ' step.
                 mapProj.SystemDefinitionValues.Clear()
+                mapProj.SystemDefinitionParameterTypes.Clear()
                 mapProj.MapProjectionType = SpatialReferenceClasses.MapProjectionSystemType.MapProjectionParameters
                 node = temp.SelectSingleNode("stdparll")
                 If node IsNot Nothing Then
