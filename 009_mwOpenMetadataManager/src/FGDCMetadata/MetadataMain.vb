@@ -981,6 +981,7 @@ Namespace FGDCMetadata
 
                     Dim depthresList As XmlNodeList = tmpXML.SelectNodes("depthres")
                     If Not depthresList Is Nothing And depthresList.Count > 0 Then
+                        _SpatialReference.VerticalCoordSystem.DepthSystem.Resolutions.Clear()
                         For i As Integer = 0 To depthresList.Count - 1
                             _SpatialReference.VerticalCoordSystem.DepthSystem.Resolutions.Add(depthresList(i).InnerText)
                         Next
