@@ -252,6 +252,7 @@ Public Class frmContact
 		' An index of -1 is skipped rather than used as a position in the list.
 		If itmslctrCurrVoiceNumber.SelectedIndex <> -1 Then
 			_Contact.VoiceTelephoneNumbers.Item(itmslctrCurrVoiceNumber.SelectedIndex) = txtbxCurrVoiceNum.Text
+			_HasChanged = True
 		End If
 	End Sub
 
@@ -273,6 +274,7 @@ Public Class frmContact
 	Private Sub txtbxCurrFaxNumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxCurrFaxNumber.TextChanged
 		If itmslctrCurrFaxNumber.SelectedIndex <> -1 Then
 			_Contact.FaxNumbers.Item(itmslctrCurrFaxNumber.SelectedIndex) = txtbxCurrFaxNumber.Text
+			_HasChanged = True
 		End If
 	End Sub
 
@@ -294,6 +296,7 @@ Public Class frmContact
 	Private Sub txtbxCurrEmailAddress_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxCurrEmailAddress.TextChanged
 		If itmslctrCurrEmailAddress.SelectedIndex <> -1 Then
 			_Contact.EmailAddresses.Item(itmslctrCurrEmailAddress.SelectedIndex) = txtbxCurrEmailAddress.Text
+			_HasChanged = True
 		End If
 	End Sub
 
@@ -315,6 +318,7 @@ Public Class frmContact
 	Private Sub txtbxCurrTDDTYYNumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbxCurrTDDTYYNumber.TextChanged
 		If itmslctrCurrTDDTYYNumber.SelectedIndex <> -1 Then
 			_Contact.TDDTTYNumbers.Item(itmslctrCurrTDDTYYNumber.SelectedIndex) = txtbxCurrTDDTYYNumber.Text
+			_HasChanged = True
 		End If
 	End Sub
 

@@ -93,8 +93,22 @@ Public Class DistributionPanelTests
         SelectItem(editor.itmslctrCurrDistribution, 0)
         editor.btnApply.PerformClick()
 
+        ' An e-mail address alone edited in the metadata contact's dialog is saved on OK.
+        ShowNode(editor, "tbpgMetadataGeneral")
+        Dim fill As New Timer With {.Interval = 50}
+        AddHandler fill.Tick, Sub()
+                                  fill.Stop()
+                                  Dim contact As frmContact = Application.OpenForms.OfType(Of frmContact).Single()
+                                  contact.txtbxCurrEmailAddress.Text = "maps@county.example"
+                                  contact.btnOK.PerformClick()
+                              End Sub
+        fill.Start()
+        editor.btnMetadataContact.PerformClick()
+        editor.btnOK.PerformClick()
+
         Dim saved As New MetadataMain
         saved.Load(file)
+        Assert.Equal({"maps@county.example"}, saved.Reference.Contact.EmailAddresses)
         Assert.Equal("Same day", saved.Distributions(1).StandardOrderProcess(0).Turnaround)
         Assert.Equal("20080401", saved.Distributions(0).AvailableTimePeriod.TimePeriods.Single().CalendarDate)
         Assert.Equal({"20090101", "20091231"}, saved.Distributions(1).AvailableTimePeriod.TimePeriods.Select(Function(p) p.CalendarDate))
