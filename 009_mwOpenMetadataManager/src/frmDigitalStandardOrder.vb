@@ -120,7 +120,9 @@ Public Class frmDigitalStandardOrder
                         curNewOffTrans.RecordingCapacity.RecordingDensities.Add(DigitalsSource(curDigital).TransferOptions(curTransferOption).OfflineTransfer(curOffTrans).RecordingCapacity.RecordingDensities(curRecDensities))
                     Next
                     curNewOffTrans.RecordingCapacity.RecordingDensityUnits = DigitalsSource(curDigital).TransferOptions(curTransferOption).OfflineTransfer(curOffTrans).RecordingCapacity.RecordingDensityUnits
-                    curNewOffTrans.RecordingFormats = DigitalsSource(curDigital).TransferOptions(curTransferOption).OfflineTransfer(curOffTrans).RecordingFormats
+                    For curRecFormat As Integer = 0 To DigitalsSource(curDigital).TransferOptions(curTransferOption).OfflineTransfer(curOffTrans).RecordingFormats.Count - 1
+                        curNewOffTrans.RecordingFormats.Add(DigitalsSource(curDigital).TransferOptions(curTransferOption).OfflineTransfer(curOffTrans).RecordingFormats(curRecFormat))
+                    Next
                     curNewTransferOption.OfflineTransfer.Add(curNewOffTrans)
                 Next
                 'Then online transfers

@@ -82,6 +82,16 @@ Public Class DistributionPanelTests
         Assert.True(editor.rdobtnOrderDigital.Checked)
         Assert.Equal("(2 orders)", editor.lblDigitalCount.Text)
         Assert.False(editor.btnApply.Enabled)
+        ' A recording format changed in the digital order dialog and then cancelled stays as it was.
+        Dim order As StandardOrderProcess = Model(editor).Distributions(1).StandardOrderProcess(0)
+        Dim dialog As New frmDigitalStandardOrder
+        dialog.Base = Model(editor)
+        dialog.DigitalsParent = order
+        dialog.Digitals = order.DigitalOrders
+        dialog.Show()
+        dialog.cmbxRecordingFormats.Text = "UDF"
+        dialog.btnCancel.PerformClick()
+        Assert.Equal({"ISO 9660"}, order.DigitalOrders(0).TransferOptions(0).OfflineTransfer(0).RecordingFormats)
 
         editor.txtbxOrderTurnaround.Text = "Same day"
         ' Stepping between a distribution with a single date and one with a range keeps both.
