@@ -537,12 +537,12 @@ Partial Public Class frmEditMetadata
     End Sub 'txtbxAttrDomRangeMeasureResolution_TextChanged
 
     ''' <summary>
-    ''' Only digits and control characters get through, and other keys are swallowed. Typing 2.5
-    ''' leaves 25 in the box because the '.' is dropped, and a '-' cannot be entered. Text pasted
+    ''' Only digits, the '.' and control characters get through, and other keys are swallowed.
+    ''' Typing 2.5 leaves 2.5 in the box, and a '-' cannot be entered. Text pasted
     ''' with Ctrl+V does not pass through KeyPress.
     ''' </summary>
     Private Sub txtbxAttrDomRangeMeasureResolution_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtbxAttrDomRangeMeasureResolution.KeyPress
-        If Char.IsNumber(e.KeyChar) = False And Char.IsControl(e.KeyChar) = False Then
+        If Char.IsNumber(e.KeyChar) = False And Char.IsControl(e.KeyChar) = False And e.KeyChar <> "."c Then
             e.Handled = True
         End If
     End Sub 'txtbxAttrDomRangeMeasureResolution_KeyPress

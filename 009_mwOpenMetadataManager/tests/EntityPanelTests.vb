@@ -49,6 +49,15 @@ Public Class EntityPanelTests
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(radio, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
     End Sub
 
+    ''' <summary>Types the text key by key; a key that the box's KeyPress handler takes does not reach the box.</summary>
+    Private Shared Sub TypeKeys(ByVal box As TextBox, ByVal text As String)
+        For Each key As Char In text
+            Dim e As New KeyPressEventArgs(key)
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {e})
+            If Not e.Handled Then box.AppendText(key)
+        Next
+    End Sub
+
     <Fact>
     Public Sub OverviewsAndADetailedDescriptionEnteredInTheEditorAreSaved()
         Dim file As String = Path.Combine(mDir, "new.xml")
@@ -84,6 +93,7 @@ Public Class EntityPanelTests
         Assert.True(editor.grpbxAttrDomainRange.Visible)
         editor.txtbxAttrDomRangeMin.Text = "0"
         editor.txtbxAttrDomRangeMax.Text = "640"
+        TypeKeys(editor.txtbxAttrDomRangeMeasureResolution, "2.5")
 
         ' Back on the first attribute its label and first enumerated value show again.
         Pick(editor.itmslctrCurrAttribute, 0)
@@ -109,6 +119,7 @@ Public Class EntityPanelTests
         Assert.Equal(AttributeDomainType.Ranged, acres.DomainType)
         Assert.Equal("0", acres.RangeDomain.Minimum)
         Assert.Equal("640", acres.RangeDomain.Maximum)
+        Assert.Equal("2.5", acres.RangeDomain.MeasurementResolution)
     End Sub
 
     <Fact>
