@@ -232,6 +232,7 @@ Partial Public Class frmEditMetadata
                     SetChanged(True)
                 End If
             End If
+            frmDistGenDistributor.Dispose()
         End If
     End Sub
 #End Region
@@ -389,6 +390,7 @@ Partial Public Class frmEditMetadata
                 End If
                 SetChanged(True)
             End If
+            frmDigitalStdOrder.Dispose()
         End If
     End Sub
 #End Region
