@@ -423,7 +423,7 @@ Partial Public Class frmPlanarEncoding
     End Sub
 
     Private Sub rdobtnSPCSObMercPoint_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rdobtnSPCSObMercPoint.MouseClick
-        If _Encoding.GridCoordSystem.GridSystemType = GridCoordSystemType.StatePlaneCoordinateSystem AndAlso _Encoding.GridCoordSystem.GridSystemObliqueMercatorLineType <> GridCoordSystemObliqueMercatorLineType.Point Then
+        If _Encoding.GridCoordSystem.GridSystemType = GridCoordSystemType.StatePlaneCoordinateSystem AndAlso (_Encoding.GridCoordSystem.GridSystemStatePlaneType <> GridCoordSystemStatePlaneType.ObliqueMercator OrElse _Encoding.GridCoordSystem.GridSystemObliqueMercatorLineType <> GridCoordSystemObliqueMercatorLineType.Point) Then
             ' The point and azimuth buttons both select ObliqueMercator and differ only in the
             ' line type they store. Both values are set before the list is cleared and reloaded.
             _Encoding.GridCoordSystem.GridSystemStatePlaneType = GridCoordSystemStatePlaneType.ObliqueMercator
@@ -435,7 +435,7 @@ Partial Public Class frmPlanarEncoding
     End Sub
 
     Private Sub rdobtnSPCSOblMercAzi_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rdobtnSPCSOblMercAzi.MouseClick
-        If _Encoding.GridCoordSystem.GridSystemType = GridCoordSystemType.StatePlaneCoordinateSystem AndAlso _Encoding.GridCoordSystem.GridSystemObliqueMercatorLineType <> GridCoordSystemObliqueMercatorLineType.Azimuth Then
+        If _Encoding.GridCoordSystem.GridSystemType = GridCoordSystemType.StatePlaneCoordinateSystem AndAlso (_Encoding.GridCoordSystem.GridSystemStatePlaneType <> GridCoordSystemStatePlaneType.ObliqueMercator OrElse _Encoding.GridCoordSystem.GridSystemObliqueMercatorLineType <> GridCoordSystemObliqueMercatorLineType.Azimuth) Then
             _Encoding.GridCoordSystem.GridSystemStatePlaneType = GridCoordSystemStatePlaneType.ObliqueMercator
             _Encoding.GridCoordSystem.GridSystemObliqueMercatorLineType = GridCoordSystemObliqueMercatorLineType.Azimuth
             _Encoding.GridCoordSystem.SystemDefinitionValues.Clear()

@@ -155,6 +155,12 @@ Public Class SpatialPanelTests
         dlg.EncodingParent = record.SpatialReference.HorizontalCoordSystem
         dlg.Encoding = record.SpatialReference.HorizontalCoordSystem.PlanarSystem(editor.itmslctrCurrPlanar.SelectedIndex)
         dlg.Show()
+        ' Oblique Mercator by point, picked again after another state plane kind, shows its boxes again.
+        dlg.cmbxEncodingType.SelectedItem = "State Plane Coordinate System"
+        Click(dlg.rdobtnSPCSObMercPoint)
+        Click(dlg.rdobtnSPCSTransMerc)
+        Click(dlg.rdobtnSPCSObMercPoint)
+        Assert.True(dlg.pnlSPCSObliqueMercPoint.Visible)
         dlg.cmbxEncodingType.SelectedItem = "Transverse Mercator"
         dlg.txtbxTransMercScaleFCM.Text = "0.9996"
         dlg.txtbxTransMercLongCM.Text = "-90"
