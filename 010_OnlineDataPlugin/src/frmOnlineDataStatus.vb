@@ -26,6 +26,7 @@ Public Class frmOnlineDataStatus
     ''' </summary>
     Private m_UpdateQueue As Hashtable 'of StatusUpdateQueueItem
     Private m_UpdateThread As System.Threading.Thread
+    Private ReadOnly m_UpdateQueueLock As New Object
 
     ''' <summary>
     ''' One pending status-bar update: its text and its progress value.
@@ -78,26 +79,28 @@ Public Class frmOnlineDataStatus
         End If
     End Sub
     Private Sub form_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        Dim Key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\\MapWindowODP")
-        ' Placement is saved only while the form is shown and not minimized, so a minimized
-        ' position is never written.
-        If Visible = True And Me.WindowState <> FormWindowState.Minimized Then
-            Key.SetValue(Me.Name & "_x", Me.Location.X)
-            Key.SetValue(Me.Name & "_y", Me.Location.Y)
-            Key.SetValue(Me.Name & "_w", Me.Size.Width)
-            Key.SetValue(Me.Name & "_h", Me.Size.Height)
-        End If
+        Using Key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\\MapWindowODP")
+            ' Placement is saved only while the form is shown and not minimized, so a minimized
+            ' position is never written.
+            If Visible = True And Me.WindowState <> FormWindowState.Minimized Then
+                Key.SetValue(Me.Name & "_x", Me.Location.X)
+                Key.SetValue(Me.Name & "_y", Me.Location.Y)
+                Key.SetValue(Me.Name & "_w", Me.Size.Width)
+                Key.SetValue(Me.Name & "_h", Me.Size.Height)
+            End If
+        End Using
 
     End Sub
     Private Sub form_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        Dim Key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\\MapWindowODP")
-        ' Same rule as form_Move.
-        If Visible = True And Me.WindowState <> FormWindowState.Minimized Then
-            Key.SetValue(Me.Name & "_x", Me.Location.X)
-            Key.SetValue(Me.Name & "_y", Me.Location.Y)
-            Key.SetValue(Me.Name & "_w", Me.Size.Width)
-            Key.SetValue(Me.Name & "_h", Me.Size.Height)
-        End If
+        Using Key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\\MapWindowODP")
+            ' Same rule as form_Move.
+            If Visible = True And Me.WindowState <> FormWindowState.Minimized Then
+                Key.SetValue(Me.Name & "_x", Me.Location.X)
+                Key.SetValue(Me.Name & "_y", Me.Location.Y)
+                Key.SetValue(Me.Name & "_w", Me.Size.Width)
+                Key.SetValue(Me.Name & "_h", Me.Size.Height)
+            End If
+        End Using
     End Sub
 
     Public Sub New(ByVal MainPlugin As clsODPMWInterface)
@@ -114,14 +117,15 @@ Public Class frmOnlineDataStatus
         ' The timer is started by Activated or VisibleChanged, not here.
         UpdateTimer.Enabled = False
         Try
-            Dim Key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\MapWindowODP", False)
-            ' A missing key or value makes ToString throw, and the Catch then leaves the designer
-            ' placement in place.
-            If Key.GetValue(Me.Name & "_x").ToString <> "" And Key.GetValue(Me.Name & "_y").ToString <> "" And _
-                Key.GetValue(Me.Name & "_w").ToString <> "" And Key.GetValue(Me.Name & "_h").ToString <> "" Then
-                Me.Location = New System.Drawing.Point(CInt(Double.Parse(Key.GetValue(Me.Name & "_x").ToString, Globalization.CultureInfo.InvariantCulture)), CInt(Double.Parse(Key.GetValue(Me.Name & "_y").ToString, Globalization.CultureInfo.InvariantCulture)))
-                Me.Size = New System.Drawing.Size(CInt(Double.Parse(Key.GetValue(Me.Name & "_w").ToString, Globalization.CultureInfo.InvariantCulture)), CInt(Double.Parse(Key.GetValue(Me.Name & "_h").ToString, Globalization.CultureInfo.InvariantCulture)))
-            End If
+            Using Key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\MapWindowODP", False)
+                ' A missing key or value makes ToString throw, and the Catch then leaves the designer
+                ' placement in place.
+                If Key.GetValue(Me.Name & "_x").ToString <> "" And Key.GetValue(Me.Name & "_y").ToString <> "" And _
+                    Key.GetValue(Me.Name & "_w").ToString <> "" And Key.GetValue(Me.Name & "_h").ToString <> "" Then
+                    Me.Location = New System.Drawing.Point(CInt(Double.Parse(Key.GetValue(Me.Name & "_x").ToString, Globalization.CultureInfo.InvariantCulture)), CInt(Double.Parse(Key.GetValue(Me.Name & "_y").ToString, Globalization.CultureInfo.InvariantCulture)))
+                    Me.Size = New System.Drawing.Size(CInt(Double.Parse(Key.GetValue(Me.Name & "_w").ToString, Globalization.CultureInfo.InvariantCulture)), CInt(Double.Parse(Key.GetValue(Me.Name & "_h").ToString, Globalization.CultureInfo.InvariantCulture)))
+                End If
+            End Using
         Catch
         End Try
 
@@ -203,9 +207,11 @@ Public Class frmOnlineDataStatus
     ''' the bar go once the queue is empty. An empty msg lets the text panel go the same way.
     ''' </summary>
     Public Sub sbupdate(ByVal key As Long, ByVal msg As String, ByVal progress As Integer)
-        If m_UpdateQueue Is Nothing Then m_UpdateQueue = New Hashtable
-        If m_UpdateQueue.Contains(key) Then m_UpdateQueue.Remove(key)
-        m_UpdateQueue.Add(key, New StatusUpdateQueueItem(msg, progress))
+        SyncLock m_UpdateQueueLock
+            If m_UpdateQueue Is Nothing Then m_UpdateQueue = New Hashtable
+            If m_UpdateQueue.Contains(key) Then m_UpdateQueue.Remove(key)
+            m_UpdateQueue.Add(key, New StatusUpdateQueueItem(msg, progress))
+        End SyncLock
 
         If m_UpdateThread Is Nothing OrElse Not m_UpdateThread.IsAlive Then
             m_UpdateThread = New System.Threading.Thread(AddressOf StatusUpdateQueueRunner)
@@ -267,31 +273,37 @@ Public Class frmOnlineDataStatus
             Dim bestProgress As Integer = Integer.MaxValue
             Dim bestKey As Long = -1
 
-            Try
-                Dim enu As IDictionaryEnumerator
+            SyncLock m_UpdateQueueLock
+                Try
+                    Dim enu As IDictionaryEnumerator
 
-                ' sbupdate adds and removes entries from another thread. If the table changes
-                ' during this walk, the enumerator throws, the pass is dropped, and it is retried
-                ' after the sleep.
-                enu = m_UpdateQueue.GetEnumerator
+                    ' sbupdate adds and removes entries from another thread, so this walk holds
+                    ' m_UpdateQueueLock. If the enumerator throws, the pass is dropped, and it is
+                    ' retried after the sleep.
+                    enu = m_UpdateQueue.GetEnumerator
 
-                Do While enu.MoveNext
-                    If enu.Current.value.progress < bestProgress Then
-                        bestProgress = enu.Current.value.progress
-                        bestKey = CLng(enu.Key)
-                    End If
-                Loop
-            Catch ex As Exception
-                Debug.WriteLine(ex.ToString)
-                bestKey = -1
-            End Try
+                    Do While enu.MoveNext
+                        If enu.Current.value.progress < bestProgress Then
+                            bestProgress = enu.Current.value.progress
+                            bestKey = CLng(enu.Key)
+                        End If
+                    Loop
+                Catch ex As Exception
+                    Debug.WriteLine(ex.ToString)
+                    bestKey = -1
+                End Try
+            End SyncLock
 
             ' -1 means the pass found nothing, so queue keys are expected to be zero or greater.
             If bestKey > -1 Then
-                Dim msg As String = m_UpdateQueue(bestKey).msg
-                Dim progress As Integer = m_UpdateQueue(bestKey).progress
+                Dim msg As String
+                Dim progress As Integer
 
-                m_UpdateQueue.Remove(bestKey)
+                SyncLock m_UpdateQueueLock
+                    msg = m_UpdateQueue(bestKey).msg
+                    progress = m_UpdateQueue(bestKey).progress
+                    m_UpdateQueue.Remove(bestKey)
+                End SyncLock
 
                 ' The target method is named by the string "_StatusUpdateQueueRunnerSafeInvoke",
                 ' so renaming that method means changing this string too.
@@ -304,6 +316,7 @@ Public Class frmOnlineDataStatus
     End Sub
 
     Public Sub DataUpdateReady(ByVal FetchingForItem As clsLoadedItem)
+        Dim Locked As Boolean = False
         Try
             'Check if we already have the layer loaded.  If not, load it.
             If FetchingForItem Is Nothing Then Exit Sub
@@ -313,6 +326,7 @@ Public Class frmOnlineDataStatus
             If FetchingForItem.LockDuringUpdate Then
                 m_MainPlugin.m_MapWin.View.LockLegend()
                 m_MainPlugin.m_MapWin.View.LockMap()
+                Locked = True
             End If
 
             ' This is read before LoadedTempFile is overwritten below. The file it names is
@@ -518,7 +532,7 @@ Public Class frmOnlineDataStatus
             ' Errors are sent to form_ErrorLog rather than thrown to the caller.
             clsSafeInvokeHandler.Invoke(m_MainPlugin.form_ErrorLog, "Add", ex)
         Finally
-            If FetchingForItem.LockDuringUpdate Then
+            If Locked Then
                 m_MainPlugin.m_MapWin.View.UnlockLegend()
                 m_MainPlugin.m_MapWin.View.UnlockMap()
             End If
