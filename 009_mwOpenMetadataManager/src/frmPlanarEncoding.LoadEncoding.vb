@@ -154,10 +154,10 @@ Partial Public Class frmPlanarEncoding
 
         iIndex = cmbxEncodingType.SelectedIndex
         sText = cmbxEncodingType.Text
-        ' The combo index decides the family. Indexes 1 to 22 are map projections, 25 to 29 are
-        ' grid systems, and 32 is local planar. Every other index, including 0, 23, 24, 30 and 31,
-        ' gives Unknown.
-        If iIndex > 0 And iIndex < 23 Then
+        ' The combo index decides the family. Indexes 2 to 23 are map projections, 26 to 30 are
+        ' grid systems, and 33 is local planar. Every other index, the blank entries and the
+        ' headings, gives Unknown.
+        If iIndex > 1 And iIndex < 24 Then
             _Encoding.SystemType = PlanarSystemType.MapProjection
 
             ' Within a family the subtype comes from the item text, not the index. Text that
@@ -215,7 +215,7 @@ Partial Public Class frmPlanarEncoding
                 Case Else
                     _Encoding.MapProjection.MapProjectionType = MapProjectionSystemType.Unknown
             End Select
-        ElseIf iIndex > 24 And iIndex < 30 Then
+        ElseIf iIndex > 25 And iIndex < 31 Then
             _Encoding.SystemType = PlanarSystemType.GridCoordinateSystem
             Select Case sText
                 Case "Universal Transverse Mercator"
@@ -235,7 +235,7 @@ Partial Public Class frmPlanarEncoding
                 Case Else
                     _Encoding.GridCoordSystem.GridSystemType = GridCoordSystemType.Unknown
             End Select
-        ElseIf iIndex = 32 Then
+        ElseIf iIndex = 33 Then
             _Encoding.SystemType = PlanarSystemType.LocalPlanarSystem
         Else
             _Encoding.SystemType = PlanarSystemType.Unknown

@@ -591,12 +591,22 @@ Partial Public Class frmPlanarEncoding
     ''' </summary>
     Private Sub txtbxLocalPlanarDesc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxLocalPlanarDesc.TextChanged
 
+        If _Encoding.SystemType = FGDCMetadata.SpatialReferenceClasses.PlanarSystemType.LocalPlanarSystem Then
+            _Encoding.LocalPlanarSystem.Description = txtbxLocalPlanarDesc.Text
+            _HasChanged = True
+        End If
+
     End Sub
 
     ''' <summary>
     ''' Handles changes to the Local Planar Georef Info value
     ''' </summary>
     Private Sub txtbxLocalPlanarGeorefInfo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbxLocalPlanarGeorefInfo.TextChanged
+
+        If _Encoding.SystemType = FGDCMetadata.SpatialReferenceClasses.PlanarSystemType.LocalPlanarSystem Then
+            _Encoding.LocalPlanarSystem.GeoreferenceInfo = txtbxLocalPlanarGeorefInfo.Text
+            _HasChanged = True
+        End If
 
     End Sub
 

@@ -172,10 +172,22 @@ Public Class SpatialPanelTests
 
         SelectItem(editor.itmslctrCurrPlanar, 3)
         Assert.Equal("(Transverse Mercator)", editor.lblHorizontalEncodingType.Text)
+
+        ' A local planar system takes its description and georeference from the dialog.
+        AddItem(editor.itmslctrCurrPlanar)
+        Dim local As New frmPlanarEncoding
+        local.Base = record
+        local.EncodingParent = record.SpatialReference.HorizontalCoordSystem
+        local.Encoding = record.SpatialReference.HorizontalCoordSystem.PlanarSystem(editor.itmslctrCurrPlanar.SelectedIndex)
+        local.Show()
+        local.cmbxEncodingType.SelectedItem = "Local Planar"
+        local.txtbxLocalPlanarDesc.Text = "Plant grid"
+        local.txtbxLocalPlanarGeorefInfo.Text = "Tied to monument 4"
+        local.btnOK.PerformClick()
         editor.btnApply.PerformClick()
 
         Dim planars = Saved().SpatialReference.HorizontalCoordSystem.PlanarSystem
-        Assert.Equal(3, planars.Count)
+        Assert.Equal(4, planars.Count)
         Assert.Equal("0.05", planars(0).PlanarCoordinateInfo.CoordinateRepresentation.AbscissaResolution)
         With planars(2)
             Assert.Equal("Transverse Mercator", .MapProjection.SystemName)
@@ -188,6 +200,8 @@ Public Class SpatialPanelTests
             Assert.Equal("North", .PlanarCoordinateInfo.DistanceBearingRepresentation.BearingReferenceDirection)
             Assert.Equal("Grid", .PlanarCoordinateInfo.DistanceBearingRepresentation.BearingReferenceMeridian)
         End With
+        Assert.Equal("Plant grid", planars(3).LocalPlanarSystem.Description)
+        Assert.Equal("Tied to monument 4", planars(3).LocalPlanarSystem.GeoreferenceInfo)
     End Sub
 
     <Fact>
