@@ -20,7 +20,7 @@ namespace EvteRel.DataSources.Tests
 {
     /// <summary>
     /// The host stand-in with the plug-in, and a layer of three squares: CODE A, B, C; NAME
-    /// Apple, Banana, Kiwi; AREA 100, 200, 300. owners.xls has the sheets Owners (PARCEL, OWNER,
+    /// Apple, Banana, Kiwi; AREA 100, 200, 300. owners.xls has the sheets Owners (PARCEL, NAME,
     /// VALUE: B, A and D) and Notes.
     /// </summary>
     public class DataSourcesTests : IDisposable
@@ -44,7 +44,7 @@ namespace EvteRel.DataSources.Tests
             xls = Path.Combine(dir, "owners.xls");
             var workbook = new HSSFWorkbook();
             ISheet sheet = workbook.CreateSheet("Owners");
-            object[][] rows = { new object[] { "PARCEL", "OWNER", "VALUE" }, new object[] { "B", "Bob", 2500.5 },
+            object[][] rows = { new object[] { "PARCEL", "NAME", "VALUE" }, new object[] { "B", "Bob", 2500.5 },
                                 new object[] { "A", "Ann", 1200.0 }, new object[] { "D", "Dan", 900.0 } };
             for (int r = 0; r < rows.Length; r++)
             {
@@ -85,7 +85,8 @@ namespace EvteRel.DataSources.Tests
             ClickShape(2, 1);
 
             var table = (DataTable)((DataGridView)identify.Controls.Find("dgvIdentify", true).Single()).DataSource;
-            Assert.Equal(new[] { "shapeID", "CODE", "NAME", "AREA", "OWNER", "VALUE" },
+            // The sheet's NAME stands beside the layer's under the table's name.
+            Assert.Equal(new[] { "shapeID", "CODE", "NAME", "AREA", "DataSource.NAME", "VALUE" },
                 table.Columns.Cast<DataColumn>().Select(c => c.ColumnName));
             Assert.Equal(new[] { "0 A Apple 100 Ann 1200", "2 C Kiwi 300  " },
                 table.Rows.Cast<DataRow>().Select(r => string.Join(" ", r.ItemArray)));

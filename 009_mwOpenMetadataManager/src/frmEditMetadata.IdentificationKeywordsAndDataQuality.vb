@@ -516,13 +516,12 @@ Partial Public Class frmEditMetadata
             ' This runs only with a graphic selected, so the write below always has a target.
             Dim strTemp As String = cmbxGraphicFileType.Text
             If strTemp.Contains("(*.") Then
-                ' The extension is cut out of the display text: four characters after "(*." are
-                ' taken and a closing parenthesis is dropped. For "JPEG (*.jpg)" that gives "jpg)"
-                ' and then "jpg"; for "(*.tiff)" it gives "tiff". Text without "(*." is stored
-                ' exactly as typed.
-                strTemp = strTemp.Substring(strTemp.IndexOf("(*.") + 3, 4)
-                If strTemp.EndsWith(")") Then
-                    strTemp = strTemp.Remove(strTemp.Length - 1)
+                ' The extension is cut out of the display text: what follows "(*." is taken, up to
+                ' a closing parenthesis. For "JPEG (*.jpg)" that gives "jpg"; for "(*.tiff)" it
+                ' gives "tiff". Text without "(*." is stored exactly as typed.
+                strTemp = strTemp.Substring(strTemp.IndexOf("(*.") + 3)
+                If strTemp.Contains(")") Then
+                    strTemp = strTemp.Remove(strTemp.IndexOf(")"))
                 End If
             End If
             _Metadata.Identification.BrowseGraphics(itmslctrCurrGraphic.SelectedIndex).FileType = strTemp

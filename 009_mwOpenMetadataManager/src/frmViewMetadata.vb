@@ -114,7 +114,8 @@ Public Class frmViewMetadata
     ''' StyleSheetPath, and returns the copy's path. The copy sits beside the source, so that folder
     ''' must be writable. For example, C:\data\roads.shp.xml gives
     ''' C:\data\roads.shp_tempStyleSheet.xml. Any earlier copy is deleted first because File.Copy
-    ''' throws when the target already exists.
+    ''' throws when the target already exists. An empty StyleSheetPath, as for the XML tree, leaves
+    ''' the copy with no instruction, so the browser shows the document as a tree.
     ''' </summary>
     Private Function GetTempCopyWithStyleSheet(ByVal StyleSheetPath As String) As String
 
@@ -122,7 +123,8 @@ Public Class frmViewMetadata
         Dim XMLDoc As System.Xml.XmlDocument
         Dim procNode As System.Xml.XmlNode
         Dim existNode As System.Xml.XmlNode
-        ' Stays empty when no file is open. That empty value is then both recorded and returned.
+        ' Stays empty when no file is open. That empty value is recorded, and a blank page is
+        ' returned.
         Dim TempFilename As String = ""
 
         'If the current filename is set
@@ -152,8 +154,12 @@ Public Class frmViewMetadata
             'See if the processing instruction exists
             existNode = XMLDoc.SelectSingleNode("processing-instruction('xml-stylesheet')")
 
-            'If it does not exist it needs to be inserted
-            If existNode Is Nothing Then
+            'With no stylesheet, any instruction in the file is removed
+            If StyleSheetPath = "" Then
+                If existNode IsNot Nothing Then XMLDoc.RemoveChild(existNode)
+
+                'If it does not exist it needs to be inserted
+            ElseIf existNode Is Nothing Then
 
                 'Add the stylesheet
                 XMLDoc.InsertAfter(procNode, XMLDoc.FirstChild)
@@ -173,6 +179,7 @@ Public Class frmViewMetadata
         _CurrTempFilename = TempFilename
 
         'Return the temp filename
+        If TempFilename = "" Then Return "about:blank"
         Return TempFilename
 
     End Function
@@ -361,7 +368,7 @@ Public Class frmViewMetadata
         Dim dlgSetup As New System.Windows.Forms.PageSetupDialog
 
         'Set the properties of the print document
-        PrintDocument1.DocumentName = txtMain.Text
+        PrintDocument1.DocumentName = System.IO.Path.GetFileName(_CurrFilename)
 
         'Set the document of the dialog box
         dlgSetup.Document = PrintDocument1
@@ -379,7 +386,7 @@ Public Class frmViewMetadata
         dlgPrint.AllowPrintToFile = True
 
         'Set the properties of the print document
-        PrintDocument1.DocumentName = txtMain.Text
+        PrintDocument1.DocumentName = System.IO.Path.GetFileName(_CurrFilename)
 
         'Set the document of the dialog box
         dlgPrint.Document = PrintDocument1
@@ -440,7 +447,7 @@ Public Class frmViewMetadata
 
     End Sub
     ''' <summary>
-    ''' An empty path still writes an instruction into the copy, with an empty href.
+    ''' The empty path leaves no stylesheet instruction in the copy.
     ''' </summary>
     Private Sub AsXMLTreeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AsXMLTreeToolStripMenuItem.Click
 

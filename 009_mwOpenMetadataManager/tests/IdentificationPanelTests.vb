@@ -140,13 +140,18 @@ Public Class IdentificationPanelTests
         Click(mEditor.itmslctrCurrGraphic, "btnAdd")
         mEditor.txtbxGraphicFilename.Text = "roads_thumb.gif"
         mEditor.txtbxGraphicDescription.Text = "Thumbnail"
+        Dim model As MetadataMain = CType(GetType(frmEditMetadata).GetField("_Metadata", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(mEditor), MetadataMain)
+        ' A type typed in the box is read up to its parenthesis, while it is typed and after.
+        For Each typed As String In {"JPEG 2000 (*.J", "JPEG 2000 (*.JPEG2000)"}
+            mEditor.cmbxGraphicFileType.Text = typed
+        Next
+        Assert.Equal("JPEG2000", model.Identification.BrowseGraphics(1).FileType)
         mEditor.cmbxGraphicFileType.SelectedItem = "Graphic Interchange Format (*.GIF)"
 
         ShowPanel("tbpgCrossRef")
         Click(mEditor.itmslctrCurrCrossRef, "btnAdd")
         Assert.True(mEditor.btnCrossRefDetails.Enabled)
         ' The title is what the citation dialog behind Details would set.
-        Dim model As MetadataMain = CType(GetType(frmEditMetadata).GetField("_Metadata", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(mEditor), MetadataMain)
         model.Identification.CrossReferences(1).Title = "State Highways"
 
         Dim id As Identification = Saved()

@@ -240,6 +240,13 @@ Public Class MetadataModelTests
                     planar.PlanarCoordinateInfo.EncodingMethod = "coordinate pair"
                     planar.PlanarCoordinateInfo.DistanceUnits = "survey feet"
                     .HorizontalCoordSystem.PlanarSystem.Add(planar)
+                    ' An ARC grid read from a file that held only part of its equirect fields.
+                    planar = New PlanarSystem(.HorizontalCoordSystem, md)
+                    planar.SystemType = PlanarSystemType.GridCoordinateSystem
+                    planar.GridCoordSystem.GridSystemType = GridCoordSystemType.ARCCoordinateSystem
+                    planar.GridCoordSystem.GridCoordARCCoordType = GridCoordSystemARCCoordType.Equirectangular
+                    planar.GridCoordSystem.SystemDefinitionValues.AddRange({"3", "30"})
+                    .HorizontalCoordSystem.PlanarSystem.Add(planar)
 
                     .VerticalCoordSystem.DepthSystem.DatumName = "Mean lower low water"
                     .VerticalCoordSystem.DepthSystem.Resolutions.Add("0.5")
@@ -248,7 +255,7 @@ Public Class MetadataModelTests
 
         With m.SpatialReference.HorizontalCoordSystem
             Assert.Equal(HorizontalSystemType.Planar, .SystemType)
-            Assert.Equal(3, .PlanarSystem.Count)
+            Assert.Equal(4, .PlanarSystem.Count)
 
             Assert.Equal(PlanarSystemType.GridCoordinateSystem, .PlanarSystem(0).SystemType)
             Assert.Equal(GridCoordSystemType.UniversalTransverseMercator, .PlanarSystem(0).GridCoordSystem.GridSystemType)
@@ -263,6 +270,8 @@ Public Class MetadataModelTests
             Assert.Equal(GridCoordSystemStatePlaneType.TransverseMercator, .PlanarSystem(2).GridCoordSystem.GridSystemStatePlaneType)
             Assert.Equal({"1201", "0.999975", "-88.333", "36.667", "300000", "0"}, .PlanarSystem(2).GridCoordSystem.SystemDefinitionValues)
             Assert.Equal("survey feet", .PlanarSystem(2).PlanarCoordinateInfo.DistanceUnits)
+            Assert.Equal(GridCoordSystemType.ARCCoordinateSystem, .PlanarSystem(3).GridCoordSystem.GridSystemType)
+            Assert.Equal({"3"}, .PlanarSystem(3).GridCoordSystem.SystemDefinitionValues)
 
             Assert.Equal("North American Datum of 1983", .GeodeticModel.HorizontalDatumName)
             Assert.Equal("298.257222101", .GeodeticModel.DenominatorFlatteningRatio)

@@ -102,11 +102,25 @@ Public Class MetadataViewerTests
         WriteRecord("<?xml-stylesheet type=""text/xsl"" href=""old.xsl""?>")
         OpenViewer(mFile)
 
-        mViewer.AsXMLTreeToolStripMenuItem.PerformClick()
-
+        mViewer.FGDCDefaultToolStripMenuItem.PerformClick()
         Dim instructions As XmlNodeList = StylesheetInstructions()
         Assert.Equal(1, instructions.Count)
-        Assert.Equal("type=""text/xsl"" href=""""", instructions(0).Value)
+        Assert.EndsWith("fgdc.xsl""", instructions(0).Value)
+
+        ' The XML tree is the browser's own view of a document with no stylesheet.
+        mViewer.AsXMLTreeToolStripMenuItem.PerformClick()
+        Assert.Equal(0, StylesheetInstructions().Count)
+        Assert.True(mViewer.XMLBrowser.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ViewsBeforeAnyFileIsOpenShowABlankPage()
+        OpenViewer("")
+
+        mViewer.AsXMLTreeToolStripMenuItem.PerformClick()
+        Assert.True(mViewer.AsXMLTreeToolStripMenuItem.Checked)
+        mViewer.FGDCClassicToolStripMenuItem.PerformClick()
+        Assert.True(mViewer.XMLBrowser.Visible)
     End Sub
 
     ''' <summary>
@@ -143,6 +157,16 @@ Public Class MetadataViewerTests
         Assert.InRange(pages, CInt(Math.Ceiling(lines / linesPerPage)), lines)
         ' A second print starts again from the top.
         Assert.Equal(pages, printer.PrintPages())
+
+        ' The job is named after the file.
+        Dim cancel As New Timer With {.Interval = 50}
+        AddHandler cancel.Tick, Sub()
+                                    cancel.Stop()
+                                    Application.OpenForms.OfType(Of Form).Last().Close()
+                                End Sub
+        cancel.Start()
+        mViewer.PageSetupToolStripMenuItem.PerformClick()
+        Assert.Equal("roads.shp.xml", printer.DocumentName)
     End Sub
 
 End Class

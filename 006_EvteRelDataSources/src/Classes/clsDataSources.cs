@@ -379,8 +379,9 @@ namespace EvteRel.DataSources.Classes
 
         /// <summary>
         /// Left join. Every row of dt1 is kept, and each column of dt2 except its key column is
-        /// appended. Rows with no match keep DBNull in the appended columns. If several dt2 rows
-        /// match one row, the later dt2 row's values win.
+        /// appended, under dt2's table name where dt1 has a column of that name, as in
+        /// "DataSource.NAME". Rows with no match keep DBNull in the appended columns. If several
+        /// dt2 rows match one row, the later dt2 row's values win.
         /// </summary>
         private DataTable MergeTables(DataTable dt1, DataTable dt2, string ColumnNameTable1, string ColumnNameTable2)
         {
@@ -397,7 +398,7 @@ namespace EvteRel.DataSources.Classes
             {
                 if (!dataColumn.ColumnName.Equals(ColumnNameTable2))
                 {
-                    result.Columns.Add(dataColumn.ColumnName, dataColumn.DataType);
+                    result.Columns.Add(result.Columns.Contains(dataColumn.ColumnName) ? dt2.TableName + "." + dataColumn.ColumnName : dataColumn.ColumnName, dataColumn.DataType);
                     newColumns[i++] = new DataColumn(dataColumn.ColumnName, dataColumn.DataType);
                 }
             }
@@ -415,8 +416,9 @@ namespace EvteRel.DataSources.Classes
                     // worksheet. The comparison is case-sensitive and whitespace is not trimmed.
                     if (row[ColumnNameTable1].ToString().Equals(row2[ColumnNameTable2].ToString()))
                     {
-                        // Unfilled slots stay null and are skipped.
-                        foreach (DataColumn newColumn in newColumns) { if (newColumn != null) { row[newColumn.ColumnName] = row2[newColumn.ColumnName]; } }
+                        // The appended columns follow dt1's, in the order of newColumns. Unfilled
+                        // slots stay null and are skipped.
+                        for (int k = 0; k < newColumns.Length; k++) { if (newColumns[k] != null) { row[dt1.Columns.Count + k] = row2[newColumns[k].ColumnName]; } }
                     }
                 }
             }

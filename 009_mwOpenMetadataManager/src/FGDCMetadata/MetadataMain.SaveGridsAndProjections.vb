@@ -145,9 +145,9 @@ Partial Public Class MetadataMain
     ''' </summary>
     Private Sub SaveGridARC(ByRef gridXML As XmlNode, ByRef gridCoord As SpatialReferenceClasses.GridCoordinateSystem)
 
-        ' A list longer than nine values is skipped entirely, and nothing under gridXML is
-        ' written.
-        If gridCoord.SystemDefinitionValues.Count <= 9 Then
+        ' An empty list, or one longer than nine values, is skipped entirely, and nothing under
+        ' gridXML is written.
+        If gridCoord.SystemDefinitionValues.Count > 0 And gridCoord.SystemDefinitionValues.Count <= 9 Then
 
             Dim arcXML As XmlNode
             Dim arcSysXML As XmlNode
@@ -165,8 +165,9 @@ Partial Public Class MetadataMain
 
             ' Both ARC types read indexes 1 to 4, but in different orders: stdparll, longcm,
             ' feast, fnorth for equirectangular, and longcm, latprjo, feast, fnorth for azimuthal
-            ' equidistant. Any other type writes only the zone.
-            If gridCoord.GridCoordARCCoordType = SpatialReferenceClasses.GridCoordSystemARCCoordType.Equirectangular Then
+            ' equidistant. Any other type, or a list of fewer than five values, writes only the
+            ' zone.
+            If gridCoord.GridCoordARCCoordType = SpatialReferenceClasses.GridCoordSystemARCCoordType.Equirectangular And gridCoord.SystemDefinitionValues.Count >= 5 Then
 
                 equirectXML = GetOrCreateNode(arcSysXML, "equirect")
 
@@ -181,7 +182,7 @@ Partial Public Class MetadataMain
 
                 arcXML = GetOrCreateNode(equirectXML, "fnorth")
                 arcXML.InnerText = gridCoord.SystemDefinitionValues.Item(4)
-            ElseIf gridCoord.GridCoordARCCoordType = SpatialReferenceClasses.GridCoordSystemARCCoordType.AzimuthalEquidistant Then
+            ElseIf gridCoord.GridCoordARCCoordType = SpatialReferenceClasses.GridCoordSystemARCCoordType.AzimuthalEquidistant And gridCoord.SystemDefinitionValues.Count >= 5 Then
                 azimEquiXML = GetOrCreateNode(arcSysXML, "azimequi")
 
                 arcXML = GetOrCreateNode(azimEquiXML, "longcm")
